@@ -1,0 +1,125 @@
+''' <summary>
+''' Shared helpers that take the file name out of a path and turn a picked file into a path relative
+''' to the project.
+''' </summary>
+Public Class Class_Fichier
+
+#Region "RECUPERER SEULEMENT LE NOM DU FICHIER SANS EXTENSION"
+    Public Shared Function Recuperer_Nom_Fichier(Optional ByVal Valeur_Actuel As String = "") As String
+        Try
+            ' Returns the text after the last backslash, extension included; a path with no
+            ' backslash comes back whole.
+            Dim Valeur As String() = Split(Valeur_Actuel, "\")
+            Return Valeur(Valeur.Length - 1)
+        Catch ex As Exception
+            Deboguer.Err = ex
+            Deboguer.ShowDialog()
+        End Try
+        ' Reached only after an error has been shown in the debug dialog.
+        Return Nothing
+    End Function
+#End Region
+
+#Region "OUVRIR UN FICHIER DEPUIS UNE BOITE DE DIALOGUE"
+    ''' <summary>
+    ''' Un control de dialogue doit être désigné en paramètre
+    ''' </summary>
+    ''' <param name="Ctrl"></param>
+    ''' <returns>Retourne le chemin du ficheir selectionné [ouvert]</returns>
+    ''' <remarks></remarks>
+    Public Shared Function Ouvrir_Fichier(ByVal Ctrl As OpenFileDialog, Optional ByVal FileName_Complete As String = "", Optional ByVal FileName_Path As String = "") As String
+        ' Returns "CANCEL!" on cancel, Nothing on error, otherwise a relative path, a bare file
+        ' name or the full path.
+        Try
+            If Ctrl.ShowDialog = DialogResult.OK Then
+                Dim Resulat As String = Nothing
+
+                'Separation du chemin
+                Dim Chm As String() = Split(Ctrl.FileName, "\")
+                Dim Chm_Sup As String() = Split(FileName_Complete, "\")
+
+                If Chm.Length - 1 >= Chm_Sup.Length - 1 Then
+                    For i = 0 To Chm.Length - 1
+
+                        ' Grows the shorter array by one on each pass, so index i always exists;
+                        ' the added slots hold Nothing.
+                        If Chm_Sup.Length > i Then Array.Resize(Chm_Sup, Chm_Sup.Length + 1)
+
+                        ' Keeps each segment that differs at the same position.
+                        ' "C:\Site\index.html" against "C:\Site\img\a.png" gives "\img\a.png".
+                        If Chm(i) <> Chm_Sup(i) Then
+                            Resulat += "\" + Chm(i)
+                        Else
+                            Resulat += ""
+                        End If
+
+                    Next
+                Else
+                    For i = 0 To Chm_Sup.Length - 1
+
+                        If Chm.Length > i Then Array.Resize(Chm, Chm.Length + 1)
+
+                        If Chm_Sup(i) <> Chm(i) Then
+                            Resulat += "\" + Chm(i)
+                        Else
+                            Resulat += ""
+                        End If
+
+                    Next
+                End If
+
+                ' Nothing and an empty string both count as no project folder here.
+                If FileName_Path <> Nothing Then
+
+                    'VERIFICATION SI LE FICHIER EXISTE DANS LE DOSSIER
+                    '******************************************************************************************************************************
+                    If My.Computer.FileSystem.FileExists(FileName_Path + Resulat) = False Then
+
+                        'MESSAGE SI L'ELEMENT DOIT ETRE COPIER OU PAS
+                        '******************************************************************************************************************************
+                        If MsgBox(LANGUAGEs.Val35 + " " + Ctrl.FileName + " " + LANGUAGEs.Val36, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+
+                            'COPIER ELEMENT DANS LE DOSSIER
+                            '******************************************************************************************************************************
+                            My.Computer.FileSystem.CopyFile(Ctrl.FileName, FileName_Path + "\" + Ctrl.SafeFileName, True)
+
+                            'ON RENVOIE LE NOM DU FICHIER SUIVI DE SON EXTENSION
+                            '******************************************************************************************************************************
+                            Return Ctrl.SafeFileName
+
+                        Else
+
+                            'ON RENVOIE LE CHEMIN COMPLET
+                            '******************************************************************************************************************************
+                            Return Ctrl.FileName
+
+                        End If
+
+                    Else
+
+                        'ON NE COPIE L'ELEMENT ET ON RENVOI SON CHEMIN RELATIF
+                        '******************************************************************************************************************************
+                        Return Resulat.Substring(1, Resulat.Length - 1)
+
+                    End If
+
+                Else
+
+                    'ON RENVOIE LE CHEMIN COMPLET
+                    '******************************************************************************************************************************
+                    Return Ctrl.FileName
+
+                End If
+            Else
+                ' Gives cancel its own value, apart from the Nothing returned on error.
+                Return "CANCEL!"
+            End If
+        Catch ex As Exception
+            Deboguer.Err = ex
+            Deboguer.ShowDialog()
+        End Try
+        Return Nothing
+    End Function
+#End Region
+
+End Class

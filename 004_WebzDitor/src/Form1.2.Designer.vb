@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Ouvrir_Document_OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents DockPanel As WeifenLuo.WinFormsUI.DockPanel
+    Friend WithEvents FichierToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NouveauToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SiteToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OuvrirToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnregistrerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EnregistrerSousToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnregistrerToutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FermerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FermerToutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FermerToutSaufCeDocumentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ImprimerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AperçuAvantImpressionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents QuitterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnnulerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RétablirToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CouperToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopierToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CollerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SupprimerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SéléctionnerToutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DéséléctionnerToutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AllerÀLaLigneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AffichageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutilsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FenêtreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Enregistrer_Document_SaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents AProposDeWebzDitorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutilsExternesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModifierLesOutilsExternesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
