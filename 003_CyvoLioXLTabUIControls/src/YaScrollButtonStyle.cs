@@ -23,5 +23,9 @@ namespace CyvoLio.XLTab.UI.Controls
 		/// Display scroll buttons when needed.
 		/// </summary>
 		Auto = 1,
+		/// <summary>
+		/// Display scroll buttons when needed, drawn in the Visual Studio 2005 look.
+		/// </summary>
+		VisualStudio2005 = 3,
 	} // enum
 } // ns
