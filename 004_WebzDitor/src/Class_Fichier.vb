@@ -122,4 +122,68 @@ Public Class Class_Fichier
     End Function
 #End Region
 
+#Region "OUVRIR DES DOCUMENTS"
+    ''' <summary>
+    ''' paths(i) is the full path of a file and names(i) its name. Each file opens in the editor
+    ''' for its extension, any other extension as text; a file already open is activated instead.
+    ''' A newly opened file is added to File › Récent unless it is listed there already.
+    ''' </summary>
+    Public Shared Sub Ouvrir_Document(ByVal paths() As String, ByVal names() As String)
+        Try
+            For i As Integer = 0 To paths.Length - 1
+                ' "C:\site\page.html" with "page.html" gives the folder "C:\site".
+                Dim Dossier As String = paths(i).Substring(0, paths(i).Length - names(i).Length - 1)
+                If Class_Application.Determiner_Si_Document_Deja_Ouvert(Dossier, names(i), paths(i), paths(i) & "_tmp") = False Then
+                    ' The editors share these members, which are set late bound.
+                    Dim doc As Object
+                    Dim Extension As String = names(i).ToLower
+                    If Extension.EndsWith(".htm") OrElse Extension.EndsWith(".html") Then
+                        doc = New doc_Editeur_HTML
+                    ElseIf Extension.EndsWith(".php") Then
+                        doc = New doc_Editeur_PHP
+                    ElseIf Extension.EndsWith(".jsp") Then
+                        doc = New doc_Editeur_JSP
+                    ElseIf Extension.EndsWith(".css") Then
+                        doc = New doc_Editeur_CSS
+                    ElseIf Extension.EndsWith(".js") Then
+                        doc = New doc_Editeur_JavaScript
+                    ElseIf Extension.EndsWith(".xml") Then
+                        doc = New doc_Editeur_XML
+                    Else
+                        doc = New doc_Editeur_Texte
+                    End If
+                    doc.DossierFichier = Dossier
+                    doc.NomFichier = names(i)
+                    doc.NomCompletFichier = paths(i)
+                    doc.NomCompletTemporaireFichier = paths(i) & "_tmp"
+                    ' Each document keeps its undo and redo files in its own folder under
+                    ' temp\edit, so two files of the same name do not mix.
+                    doc.NomDossierTemporaireFichier = Guid.NewGuid.ToString
+                    doc.TabText = names(i)
+                    doc.Text = names(i)
+                    doc.ChargerFichier()
+                    CType(doc, WeifenLuo.WinFormsUI.DockContent).Show(Form1.DockPanel)
+
+                    ' As Form1_Load builds the entries from recent.xml: the name as text, the path
+                    ' as tooltip.
+                    Dim Deja_Recent As Boolean = False
+                    For Each Item As ToolStripItem In Form1.RécentToolStripMenuItem.DropDownItems
+                        If Item.ToolTipText = paths(i) Then Deja_Recent = True
+                    Next
+                    If Deja_Recent = False Then
+                        Dim MenuFile As New ToolStripMenuItem
+                        MenuFile.Text = names(i)
+                        MenuFile.ToolTipText = paths(i)
+                        AddHandler MenuFile.Click, New System.EventHandler(AddressOf Form1.Ouvrir_Un_Fichier_Recent_Click)
+                        Form1.RécentToolStripMenuItem.DropDownItems.Add(MenuFile)
+                    End If
+                End If
+            Next
+        Catch ex As Exception
+            Deboguer.Err = ex
+            Deboguer.ShowDialog()
+        End Try
+    End Sub
+#End Region
+
 End Class
