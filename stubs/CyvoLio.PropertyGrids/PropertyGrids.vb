@@ -13,6 +13,7 @@ Namespace CyvoLio.PropertyGrids.PropertyGrids
         Private Montrer_Proprietes As Boolean
         Private ReadOnly Titre As Label
         Private ReadOnly Commentaire As Label
+        Private ReadOnly Barre As ToolStrip
 
         Public Sub New()
             ' The help area's two labels, the title being the upper one; plain labels if the
@@ -20,6 +21,9 @@ Namespace CyvoLio.PropertyGrids.PropertyGrids
             Dim Etiquettes() As Label = (From c In Controls.OfType(Of Control)() From l In c.Controls.OfType(Of Label)() Order By l.Top Select l).ToArray
             Titre = If(Etiquettes.Length = 2, Etiquettes(0), New Label)
             Commentaire = If(Etiquettes.Length = 2, Etiquettes(1), New Label)
+            ' The toolbar stays docked at the top, where the grid lays it out, above the rows.
+            Barre = Controls.OfType(Of ToolStrip)().First
+            AddHandler Barre.DockChanged, Sub() Barre.Dock = DockStyle.Top
         End Sub
 
         ''' <summary>The rows shown when ShowCustomProperties is True, in the order added.</summary>
@@ -42,8 +46,12 @@ Namespace CyvoLio.PropertyGrids.PropertyGrids
 
         ''' <summary>Reads the Item list again, so added, cleared or changed rows show.</summary>
         Public Overrides Sub Refresh()
+            Dim Boutons() As ToolStripItem = Barre.Items.Cast(Of ToolStripItem)().ToArray
             If Montrer_Proprietes Then SelectedObject = Nothing : SelectedObject = Proprietes
             MyBase.Refresh()
+            ' Reading its object again, the grid may put back only its own buttons: the callers'
+            ' ones follow them again.
+            For Each Bouton In Boutons.Where(Function(b) Not Barre.Items.Contains(b)) : Barre.Items.Add(Bouton) : Next
         End Sub
 
         Public ReadOnly Property DocCommentTitle As Label
@@ -63,7 +71,7 @@ Namespace CyvoLio.PropertyGrids.PropertyGrids
         ''' <summary>The grid's own toolbar, where callers add their buttons.</summary>
         Public ReadOnly Property ToolStrip As ToolStrip
             Get
-                Return Controls.OfType(Of ToolStrip)().First
+                Return Barre
             End Get
         End Property
 
