@@ -273,13 +273,15 @@ Public Class doc_Editeur_JSP
     ''' <summary>
     ''' Rebuilds the tag the Inspector shows from the grid, then puts the caret back in it.
     ''' HTML_PHP_Ecriture looks for the tag's "&lt;" from one character past the index it is
-    ''' given, so it gets the index of the character before the caret.
+    ''' given, so it gets the index of the character before the caret. The position is kept
+    ''' aside first, since the new text moves the caret and so runs CaretChange.
     ''' </summary>
     Public Sub Modifier_Balise()
         Try
             If FinishLoad = True Then
-                Me.CodeEditorControl1.Document.Text = HTML_PHP_Ecriture.Modifier_Balise(Position_Balise - 1, Me.CodeEditorControl1.Document.Text, Form1.Inspecteurs.PropertyGrids1)
-                Me.CodeEditorControl1.Selection.SelStart = Position_Balise
+                Dim Position As Integer = Position_Balise
+                Me.CodeEditorControl1.Document.Text = HTML_PHP_Ecriture.Modifier_Balise(Position - 1, Me.CodeEditorControl1.Document.Text, Form1.Inspecteurs.PropertyGrids1)
+                Me.CodeEditorControl1.Selection.SelStart = Position
             End If
             Me.CodeEditorControl1.Update()
         Catch ex As Exception
