@@ -121,6 +121,7 @@ Partial Public Class Form1
             SplashScreen1.Label5.Text = "Etat : Chargement des outils externes"
             SplashScreen1.ProgressBar1.Value = 40
             '--------------------------------------------------------------
+            My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\config\tools")
             For Each File_Tools As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\config\tools")
                 Dim File_Tools_Separate() = Split(File_Tools, "\")
                 Dim File_Tools_Path = System.IO.File.ReadAllText(File_Tools)
@@ -217,6 +218,7 @@ Partial Public Class Form1
             ' Only subfolders of temp\edit are scanned, and files placed directly in it are
             ' ignored. Because each subfolder is also searched recursively, a nested folder's
             ' files are counted under its parent as well as under itself.
+            My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\temp\edit")
             For Each Dossier As String In My.Computer.FileSystem.GetDirectories(Application.StartupPath & "\temp\edit\", FileIO.SearchOption.SearchAllSubDirectories)
                 For Each Fichier As String In My.Computer.FileSystem.GetFiles(Dossier, FileIO.SearchOption.SearchAllSubDirectories)
                     Dim FichierNom As String = Recuperer_Nom_Fichier(Fichier)
