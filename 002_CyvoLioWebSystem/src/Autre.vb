@@ -10,9 +10,9 @@ Public Class Autre
     ''' <returns>String</returns>
     ''' <remarks>Dans la mesure du possible, retrouve la couleur en HTML.</remarks>
     Public Shared Function Color_To_HTML(Couleur As Color) As String
-        ' Hex gives the alpha byte as the first two digits of an opaque colour, so removing them
-        ' keeps RRGGBB: Color.Red gives FFFF0000, then #FF0000.
-        Dim HTML As String = "#" & Hex(Couleur.ToArgb).Remove(0, 2)
+        ' Hex padded to eight digits gives the alpha byte first, so removing it keeps RRGGBB:
+        ' Color.Red gives FFFF0000, then #FF0000.
+        Dim HTML As String = "#" & Hex(Couleur.ToArgb).PadLeft(8, "0"c).Remove(0, 2)
         Return HTML
     End Function
 

@@ -50,7 +50,7 @@ Public Class CSS_Ecriture
                         Dim removed As String
                         'enleve commentaire
                         Try
-                            removed = Element_Separer(Element_Separer.Length - 1).Remove(debut - 1, fin + 1)
+                            removed = Element_Separer(Element_Separer.Length - 1).Remove(debut - 1, fin - debut + 2).Trim
                             Element_Separer(Element_Separer.Length - 1) = removed
                         Catch
                         End Try
@@ -92,7 +92,7 @@ Public Class CSS_Ecriture
                         Next
 
                         'Ajoute Fermeture
-                        HTML_Final = HTML_Final & Ligne_Separer.Substring(0, Ligne_Separer.Length - 1) & Environment.NewLine & "}"
+                        HTML_Final = HTML_Final & Ligne_Separer?.Substring(0, Ligne_Separer.Length - 1) & Environment.NewLine & "}"
 
                     Else
 

@@ -1089,7 +1089,7 @@ Public Class CSS_Inspecteur
         Dim values() As String = {"", "inherit"}
 
         'Page
-        PropertyGrid1.Item.Add("windows", "", False, "Page", "", True)
+        PropertyGrid1.Item.Add("widows", "", False, "Page", "", True)
         PropertyGrid1.Item(PropertyGrid1.Item.Count - 1).Choices = New CustomChoices(values, False)
 
 
@@ -1097,15 +1097,12 @@ Public Class CSS_Inspecteur
 
     End Function
 
-    ''' <summary>
-    ''' The property name and its keyword are used exactly as written here.
-    ''' </summary>
     Public Shared Function border_collpase(ByVal PropertyGrid1 As PropertyGridControl)
 
-        Dim values() As String = {"", "inherit", "collpase", "separate"}
+        Dim values() As String = {"", "inherit", "collapse", "separate"}
 
         'Tables
-        PropertyGrid1.Item.Add("border-collpase", "", False, "Tables", "", True)
+        PropertyGrid1.Item.Add("border-collapse", "", False, "Tables", "", True)
         PropertyGrid1.Item(PropertyGrid1.Item.Count - 1).Choices = New CustomChoices(values, False)
 
 
@@ -1439,7 +1436,7 @@ Public Class CSS_Inspecteur
         Dim values() As String = {"", "inherit", "none"}
 
         'Visual
-        PropertyGrid1.Item.Add("quote", "", False, "Visual", "", True)
+        PropertyGrid1.Item.Add("quotes", "", False, "Visual", "", True)
         PropertyGrid1.Item(PropertyGrid1.Item.Count - 1).Choices = New CustomChoices(values, False)
 
 

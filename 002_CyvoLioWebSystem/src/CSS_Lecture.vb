@@ -56,7 +56,7 @@ Public Class CSS_Lecture
 
                         'enleve commentaire
                         Try
-                            removed = Element_Separer(Element_Separer.Length - 1).Remove(debut - 1, fin + 1)
+                            removed = Element_Separer(Element_Separer.Length - 1).Remove(debut - 1, fin - debut + 2).Trim
                             Element_Separer(Element_Separer.Length - 1) = removed
                         Catch
                         End Try
@@ -119,7 +119,7 @@ Public Class CSS_Lecture
                         Dim removed As String
                         'enleve commentaire
                         Try
-                            removed = Element_Separer(Element_Separer.Length - 1).Remove(debut - 1, fin + 1)
+                            removed = Element_Separer(Element_Separer.Length - 1).Remove(debut - 1, fin - debut + 2).Trim
                             Element_Separer(Element_Separer.Length - 1) = removed
                         Catch
                         End Try
@@ -171,7 +171,7 @@ Public Class CSS_Lecture
         For Each Ligne As String In Propriete
             ' Reset for every declaration so the first piece before ":" is always the name.
             Compteur_Propriete = 0
-            For Each Ligne_Separer As String In Ligne.Split(":")
+            For Each Ligne_Separer As String In Ligne.Split(New Char() {":"c}, 2)
 
                 If Compteur_Propriete = 0 Then 'print comm
                     Compteur_Propriete = 1
@@ -184,7 +184,7 @@ Public Class CSS_Lecture
                     Dim removed As String
                     'enleve commentaire
                     Try
-                        removed = CSS_Nom.Remove(debut - 1, fin + 1)
+                        removed = CSS_Nom.Remove(debut - 1, fin - debut + 2)
                         CSS_Nom = removed
                         CSS_Nom = CSS_Nom.Trim
                     Catch

@@ -27,7 +27,6 @@ Public Class CSS_Tabulation_intelligente
             If valeuractuel.Contains("{") = True Then 'si ouvert : 
                 If valeuractuel.Contains("}") = True Then
                     'si contient la 2 ouverture
-                    Compteur_Saut = Compteur_Saut - Espace
                     If Compteur_Saut > 0 Then
                         HTML(o) = Space(Compteur_Saut) & HTML(o)
                     Else

@@ -29,7 +29,7 @@ Public Class HTML_PHP_Ecriture
         Next
 
         'Determiner si c'est une balise auto-fermant
-        If HTML.Substring(Position_Debut, Position_Fin - Position_Debut).Replace(" ", "").EndsWith("/>") = True Then
+        If HTML.Substring(Position_Debut + 1, Position_Fin - Position_Debut - 1).Replace(" ", "").EndsWith("/>") = True Then
             'Balise auto-fermant
             Balise = Balise + "/>"
         Else

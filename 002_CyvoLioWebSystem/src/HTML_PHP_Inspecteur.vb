@@ -475,8 +475,8 @@ Public Class HTML_PHP_Inspecteur
         Return Nothing
     End Function
 
-    Public Shared Function behaviour(ByVal PropertyGrid1 As CyvoLio.PropertyGrids.PropertyGrids.PropertyGrids) As Object
-        PropertyGrid1.Item.Add("behaviour", "", False, "Général", "", True)
+    Public Shared Function behavior(ByVal PropertyGrid1 As CyvoLio.PropertyGrids.PropertyGrids.PropertyGrids) As Object
+        PropertyGrid1.Item.Add("behavior", "", False, "Général", "", True)
         Return Nothing
     End Function
 
@@ -524,8 +524,8 @@ Public Class HTML_PHP_Inspecteur
         Return Nothing
     End Function
 
-    Public Shared Function sheme(ByVal PropertyGrid1 As CyvoLio.PropertyGrids.PropertyGrids.PropertyGrids) As Object
-        PropertyGrid1.Item.Add("sheme", "", False, "Général", "", True)
+    Public Shared Function scheme(ByVal PropertyGrid1 As CyvoLio.PropertyGrids.PropertyGrids.PropertyGrids) As Object
+        PropertyGrid1.Item.Add("scheme", "", False, "Général", "", True)
         Return Nothing
     End Function
 

@@ -621,7 +621,7 @@ Partial Public Class HTML_PHP_Intellisense
 
             ' 5 tag-specific names plus the 16 shared ones gives 21 entries, upper bound 20.
             ReDim tbl_string_return(20)
-            tbl_string_return(0) = "access-charset"
+            tbl_string_return(0) = "accept-charset"
             tbl_string_return(1) = "onsubmit"
             tbl_string_return(2) = "action"
             tbl_string_return(3) = "enctype"
@@ -841,7 +841,7 @@ Partial Public Class HTML_PHP_Intellisense
             ' neither class nor id.
             ReDim tbl_string_return(8)
             tbl_string_return(0) = "name"
-            tbl_string_return(1) = "aligne"
+            tbl_string_return(1) = "align"
             tbl_string_return(2) = "scrolling"
             tbl_string_return(3) = "height"
             tbl_string_return(4) = "width"
@@ -1106,10 +1106,10 @@ Partial Public Class HTML_PHP_Intellisense
             tbl_string_return(0) = "scrolldelay"
             tbl_string_return(1) = "scrollamount"
             tbl_string_return(2) = "vspace"
-            tbl_string_return(3) = "bahavior"
+            tbl_string_return(3) = "behavior"
 
             tbl_string_return(4) = "align"
-            tbl_string_return(5) = "bgsound"
+            tbl_string_return(5) = "bgcolor"
             tbl_string_return(6) = "direction"
             tbl_string_return(7) = "height"
 
@@ -1145,7 +1145,7 @@ Partial Public Class HTML_PHP_Intellisense
             tbl_string_return(3) = "dir"
             tbl_string_return(4) = "xml:lang"
             tbl_string_return(5) = "xmlns"
-            tbl_string_return(6) = "sheme"
+            tbl_string_return(6) = "scheme"
 
             Return tbl_string_return
 
@@ -1406,7 +1406,7 @@ Partial Public Class HTML_PHP_Intellisense
             tbl_string_return(3) = "onchange"
             tbl_string_return(4) = "onfocus"
             tbl_string_return(5) = "onselect"
-            tbl_string_return(6) = "disabed"
+            tbl_string_return(6) = "disabled"
             tbl_string_return(7) = "name"
             tbl_string_return(8) = "size"
 
@@ -1598,7 +1598,7 @@ Partial Public Class HTML_PHP_Intellisense
             ReDim tbl_string_return(25)
             tbl_string_return(0) = "scope"
             tbl_string_return(1) = "valign"
-            tbl_string_return(2) = "collspan"
+            tbl_string_return(2) = "colspan"
             tbl_string_return(3) = "headers"
             tbl_string_return(4) = "rowspan"
             tbl_string_return(5) = "abbr"
@@ -1723,7 +1723,7 @@ Partial Public Class HTML_PHP_Intellisense
             ReDim tbl_string_return(25)
             tbl_string_return(0) = "scope"
             tbl_string_return(1) = "valign"
-            tbl_string_return(2) = "collspan"
+            tbl_string_return(2) = "colspan"
             tbl_string_return(3) = "headers"
             tbl_string_return(4) = "rowspan"
             tbl_string_return(5) = "abbr"

@@ -61,7 +61,7 @@ Public Class HTML_PHP_Lecture
                 Balise_Tout_Position = InStr(Position, HTML, ">")
                 Position_Actuel = InStr(Position, HTML, "<")
 
-                If Balise_Tout_Position > Position_Actuel Then
+                If Position_Actuel > 0 AndAlso Balise_Tout_Position > Position_Actuel Then
                     Balise_Balise_Ouverture_Sucess = False
                 End If
 
@@ -304,9 +304,7 @@ Public Class HTML_PHP_Lecture
         Do While lol <> -1
             lol = html.IndexOf(Value, lol)
             If lol <> -1 Then
-                ' Value_2 is looked for starting 10 characters past the start of Value, so one
-                ' that starts earlier is passed over.
-                toto = html.IndexOf(Value_2, lol + 10)
+                toto = html.IndexOf(Value_2, lol + Value.Length)
 
                 If toto <> -1 Then
                     decoupe = toto - lol
@@ -425,7 +423,7 @@ Public Class HTML_PHP_Lecture
             Balise = "colgroup"
         End If
         If Value.StartsWith("<dd") = True Then
-            Balise = ""
+            Balise = "dd"
         End If
         If Value.StartsWith("<del") = True Then
             Balise = "del"
