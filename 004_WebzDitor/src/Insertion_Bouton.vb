@@ -1,0 +1,50 @@
+Imports System.Windows.Forms
+''' <summary>
+''' Inserts a button with its name and text; GroupBox1 picks its action: submit (RadioButton1),
+''' reset (RadioButton2) or none (RadioButton3); CheckBox2 disables it.
+''' </summary>
+Public Class Insertion_Bouton
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Try
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+            Me.Close()
+        Catch ex As Exception
+            Deboguer.Err = ex : Deboguer.ShowDialog()
+        End Try
+    End Sub
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Try
+            Class_Insertion.Ecrire(code())
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+            Me.Close()
+        Catch ex As Exception
+            Deboguer.Err = ex : Deboguer.ShowDialog()
+        End Try
+    End Sub
+
+    Function code() As String
+        Dim Genre As String = "button"
+        If RadioButton1.Checked Then Genre = "submit"
+        If RadioButton2.Checked Then Genre = "reset"
+        Return "<input type=" & Chr(34) & Genre & Chr(34) & Class_Insertion.Attribut("name", TextBox1.Text) & Class_Insertion.Attribut("value", TextBox2.Text) &
+            Class_Insertion.Attribut("disabled", CheckBox2.Checked) & " />"
+    End Function
+
+    Private Sub Insertion_Bouton_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            Class_Language.Insertion_Bouton_Langue()
+        Catch ex As Exception
+            Deboguer.Err = ex : Deboguer.ShowDialog()
+        End Try
+    End Sub
+
+    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
+        Try
+            Gestion_TextBox.Textbox_Lettre_Chiffre_Uniquement(sender, e)
+        Catch ex As Exception
+            Deboguer.Err = ex : Deboguer.ShowDialog()
+        End Try
+    End Sub
+End Class
