@@ -15,7 +15,7 @@ Namespace WebSystem
 
         <Fact>
         Public Sub Un_commentaire_apres_le_selecteur_est_enleve()
-            Dim Commente As String = "p { margin:0 }" & NL & "h1 /* titre */ { color:red }"
+            Dim Commente As String = "p { margin:0 }" & NL & "h1 /* titre */ { color /* texte */:red }"
             Assert.Equal({"p", "h1"}, CSS_Lecture.Récupérer_Nom_Class(True, Commente))
             Assert.Equal({"color|||||red"}, CSS_Lecture.Récupérer_Propriete(Commente, "h1"))
         End Sub
