@@ -121,46 +121,7 @@ Partial Public Class Form1
             SplashScreen1.Label5.Text = "Etat : Chargement des outils externes"
             SplashScreen1.ProgressBar1.Value = 40
             '--------------------------------------------------------------
-            My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\config\tools")
-            For Each File_Tools As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\config\tools")
-                Dim File_Tools_Separate() = Split(File_Tools, "\")
-                Dim File_Tools_Path = System.IO.File.ReadAllText(File_Tools)
-                'Ajout Icone
-                Dim MenuTool As New ToolStripMenuItem
-                ' The last segment after "\" is the file name, so "...\config\tools\Editor" gives
-                ' "Editor".
-                MenuTool.Text = File_Tools_Separate(File_Tools_Separate.Length - 1)
-                MenuTool.ToolTipText = File_Tools_Path
-                If IO.File.Exists(MenuTool.ToolTipText) Then
-                    'Liste Image
-                    Dim listeic As New ImageList
-                    listeic.Images.Clear()
-                    listeic.ImageSize = New Size(32, 32)
-                    listeic.ColorDepth = ColorDepth.Depth32Bit
-                    ' Called with index -1, ExtractIcon returns the number of icons in the file
-                    ' rather than an icon handle, so this value is a count.
-                    Dim hIcon As IntPtr = ExtractIcon(Handle, MenuTool.ToolTipText, -1)
-                    ' A count of zero means the file holds no icons, and the menu item is then
-                    ' left without an image.
-                    If hIcon.ToInt32 <> 0 Then
-                        ' Get its number of icons.
-                        Dim num_icons As Int32 = hIcon.ToInt32
-                        ' Extract each icon from the EXE file.
-                        Dim i As Integer
-                        ' Icon indexes are zero-based, so for a count of 3 the calls use indexes
-                        ' 0, 1 and 2. The menu image is always the first icon in the list.
-                        For i = 1 To num_icons
-                            hIcon = ExtractIcon(Handle, MenuTool.ToolTipText, i - 1)
-                            ' Add this icon to ImageList1.
-                            listeic.Images.Add(i, Icon.FromHandle(hIcon))
-                            'Attribuer image
-                            MenuTool.Image = listeic.Images(0)
-                        Next i
-                    End If
-                End If
-                AddHandler MenuTool.Click, New System.EventHandler(AddressOf Ouvrir_Outil_Externe_Click)
-                OutilsExternesToolStripMenuItem.DropDownItems.Add(MenuTool)
-            Next
+            Charger_Outils_Externes()
             '------------------------------------------
             'Menu Récent
             '-SplashScreen-------------------------------------------------
@@ -386,6 +347,57 @@ Partial Public Class Form1
             Deboguer.Err = ex
             Deboguer.ShowDialog()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Builds Tools › External tools from the files of config\tools (each file's name is the
+    ''' caption, its text the program's path). Form1_Load and the closing of Modifier_outils_externes
+    ''' call it; the tools listed before are removed first, the edit item stays.
+    ''' </summary>
+    Public Sub Charger_Outils_Externes()
+        Do While OutilsExternesToolStripMenuItem.DropDownItems.Count > 1
+            OutilsExternesToolStripMenuItem.DropDownItems.RemoveAt(1)
+        Loop
+        My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\config\tools")
+        For Each File_Tools As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\config\tools")
+            Dim File_Tools_Separate() = Split(File_Tools, "\")
+            Dim File_Tools_Path = System.IO.File.ReadAllText(File_Tools)
+            'Ajout Icone
+            Dim MenuTool As New ToolStripMenuItem
+            ' The last segment after "\" is the file name, so "...\config\tools\Editor" gives
+            ' "Editor".
+            MenuTool.Text = File_Tools_Separate(File_Tools_Separate.Length - 1)
+            MenuTool.ToolTipText = File_Tools_Path
+            If IO.File.Exists(MenuTool.ToolTipText) Then
+                'Liste Image
+                Dim listeic As New ImageList
+                listeic.Images.Clear()
+                listeic.ImageSize = New Size(32, 32)
+                listeic.ColorDepth = ColorDepth.Depth32Bit
+                ' Called with index -1, ExtractIcon returns the number of icons in the file
+                ' rather than an icon handle, so this value is a count.
+                Dim hIcon As IntPtr = ExtractIcon(Handle, MenuTool.ToolTipText, -1)
+                ' A count of zero means the file holds no icons, and the menu item is then
+                ' left without an image.
+                If hIcon.ToInt32 <> 0 Then
+                    ' Get its number of icons.
+                    Dim num_icons As Int32 = hIcon.ToInt32
+                    ' Extract each icon from the EXE file.
+                    Dim i As Integer
+                    ' Icon indexes are zero-based, so for a count of 3 the calls use indexes
+                    ' 0, 1 and 2. The menu image is always the first icon in the list.
+                    For i = 1 To num_icons
+                        hIcon = ExtractIcon(Handle, MenuTool.ToolTipText, i - 1)
+                        ' Add this icon to ImageList1.
+                        listeic.Images.Add(i, Icon.FromHandle(hIcon))
+                        'Attribuer image
+                        MenuTool.Image = listeic.Images(0)
+                    Next i
+                End If
+            End If
+            AddHandler MenuTool.Click, New System.EventHandler(AddressOf Ouvrir_Outil_Externe_Click)
+            OutilsExternesToolStripMenuItem.DropDownItems.Add(MenuTool)
+        Next
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -65,6 +65,18 @@ Public Class Modifier_outils_externes
     End Sub
 
     ''' <summary>
+    ''' The tools added, edited or deleted here show in Tools › External tools once the dialog closes.
+    ''' </summary>
+    Private Sub Modifier_outils_externes_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        Try
+            Form1.Charger_Outils_Externes()
+        Catch ex As Exception
+            Deboguer.Err = ex
+            Deboguer.ShowDialog()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Applies the interface language, then lists every file directly in the tools folder;
     ''' subfolders are ignored.
     ''' </summary>

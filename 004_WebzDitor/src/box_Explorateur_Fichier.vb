@@ -55,7 +55,7 @@ Public Class box_Explorateur_Fichier
         End If
     End Sub
     'changement style fenetre
-    Private Sub frmSolution_DockStateChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmSolution_DockStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.DockStateChanged
         Dim itm As ToolStripMenuItem
         ' The For Each casts every entry to ToolStripMenuItem, so this menu must hold menu items
         ' only; a separator would make the cast fail.
@@ -860,6 +860,40 @@ Public Class box_Explorateur_Fichier
             Deboguer.ShowDialog()
         End Try
     End Sub
+    ''' <summary>
+    ''' Reads the Sites list again from site.xml, as after the add-a-site entry; called too by
+    ''' Nouveau_Site, Modifier_Site and Gestionnaire_des_sites when they write site.xml.
+    ''' </summary>
+    Public Sub Lister_Sites()
+        Try
+            ' After the dialog, the list is rebuilt from site.xml, with one entry per Site
+            ' element's title in file order. The separator and the add entry then go back at
+            ' the end so that the add entry stays last.
+            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & "config" & "\" & "site.xml") = True Then
+                Me.ComboBox1.Items.Clear()
+                Dim structurereader2 As New Xml.XmlTextReader(Application.StartupPath & "\" & "config" & "\" & "site.xml")
+                ' With no resolver, external DTDs or entities referenced by site.xml are not
+                ' fetched.
+                structurereader2.XmlResolver = Nothing
+                Do While (structurereader2.Read())
+                    Select Case structurereader2.NodeType
+                        Case Xml.XmlNodeType.Element
+                            Select Case structurereader2.Name
+                                Case "Site"
+                                    Dim titre As String = structurereader2.GetAttribute("title")
+                                    Me.ComboBox1.Items.Add(titre)
+                            End Select
+                    End Select
+                Loop
+                structurereader2.Close()
+            End If
+            Me.ComboBox1.Items.Add("---------------")
+            Me.ComboBox1.Items.Add(Variables.LANGUAGEs.Val5)
+        Catch ex As Exception
+            Deboguer.Err = ex
+            Deboguer.ShowDialog()
+        End Try
+    End Sub
     'gestion du changmeent de site automatique
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         Try
@@ -867,29 +901,7 @@ Public Class box_Explorateur_Fichier
             ' line, so choosing it opens Nouveau_Site instead of loading a site.
             If ComboBox1.SelectedIndex = ComboBox1.Items.Count - 1 Then
                 Nouveau_Site.ShowDialog()
-                ' After the dialog, the list is rebuilt from site.xml, with one entry per Site
-                ' element's title in file order. The separator and the add entry then go back at
-                ' the end so that the add entry stays last.
-                If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & "config" & "\" & "site.xml") = True Then
-                    Me.ComboBox1.Items.Clear()
-                    Dim structurereader2 As New Xml.XmlTextReader(Application.StartupPath & "\" & "config" & "\" & "site.xml")
-                    ' With no resolver, external DTDs or entities referenced by site.xml are not
-                    ' fetched.
-                    structurereader2.XmlResolver = Nothing
-                    Do While (structurereader2.Read())
-                        Select Case structurereader2.NodeType
-                            Case Xml.XmlNodeType.Element
-                                Select Case structurereader2.Name
-                                    Case "Site"
-                                        Dim titre As String = structurereader2.GetAttribute("title")
-                                        Me.ComboBox1.Items.Add(titre)
-                                End Select
-                        End Select
-                    Loop
-                    structurereader2.Close()
-                End If
-                Me.ComboBox1.Items.Add("---------------")
-                Me.ComboBox1.Items.Add(Variables.LANGUAGEs.Val5)
+                Lister_Sites()
             Else
                 If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & "config" & "\" & "site.xml") = True Then
                     Dim structurereader2 As New Xml.XmlTextReader(Application.StartupPath & "\" & "config" & "\" & "site.xml")
