@@ -866,7 +866,7 @@ Public Class box_Explorateur_Fichier
     ''' </summary>
     Public Sub Lister_Sites()
         Try
-            ' After the dialog, the list is rebuilt from site.xml, with one entry per Site
+            ' The list is rebuilt from site.xml, with one entry per Site
             ' element's title in file order. The separator and the add entry then go back at
             ' the end so that the add entry stays last.
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & "config" & "\" & "site.xml") = True Then
