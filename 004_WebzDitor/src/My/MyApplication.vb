@@ -48,9 +48,9 @@ Namespace My
       Try
         For Each chemin In e.CommandLine
           If System.IO.File.Exists(chemin) = True Then
-              ' The file name is the text after the last backslash, e.g. "C:\site\index.html"
-              ' gives "index.html".
-              Array = chemin.Split("\"c)
+              ' The file name is the text after the last backslash or slash, e.g. "C:\site\index.html"
+              ' or "/site/index.html" gives "index.html".
+              Array = chemin.Split("\"c, "/"c)
               Dim Chemin_Array As String() = {}
               Fichier_Array = {}
 
