@@ -1,0 +1,124 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Microsoft.VisualBasic.ApplicationServices
+Imports Xunit
+
+Namespace Menus
+
+    ''' <summary>
+    ''' WebzDitor started as its application starts it on a later start (the main form made by
+    ''' OnCreateMainForm and shown; the Startup event adds nothing then but the language, which
+    ''' Form1_Load reads again), for the tests of its menus and panels. A timer watches the modal
+    ''' windows the commands open: the test says beforehand what to do with the next one of a kind;
+    ''' an error dialog (Deboguer) or a message nobody waited for fails the test.
+    ''' </summary>
+    Public MustInherit Class Programme
+        Implements IDisposable
+
+        Protected ReadOnly Fenetre As Global.WebzDitor.Form1
+        ''' <summary>A folder of the test's own, deleted at the end.</summary>
+        Protected ReadOnly Dossier As String = Path.Combine(Path.GetTempPath(), "wz_menus_" & Guid.NewGuid().ToString("N"))
+
+        Private ReadOnly Imprevus As New List(Of String)
+        Private ReadOnly Attentes As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+        Private ReadOnly Surveillance As New Timer With {.Interval = 50}
+        Private Fin As Boolean
+
+        Protected Sub New()
+            Directory.CreateDirectory(Dossier)
+            AddHandler Surveillance.Tick, AddressOf Surveiller
+            Surveillance.Start()
+            Dim Appli As WindowsFormsApplicationBase = Global.WebzDitor.My.MyProject.Application
+            Dim Cache As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+            GetType(WindowsFormsApplicationBase).GetMethod("OnCreateMainForm", Cache).Invoke(Appli, Nothing)
+            Fenetre = GetType(WindowsFormsApplicationBase).GetProperty("MainForm", Cache).GetValue(Appli)
+            Fenetre.Show()
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>The next visible window of type T that opens gets Action (once).</summary>
+        Protected Sub Quand(Of T As Form)(ByVal Action As Action(Of T))
+            Attentes.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) Action(CType(f, T))))
+        End Sub
+
+        ''' <summary>The next message box is answered with Reponse; its text goes to Texte.</summary>
+        Protected Sub Quand_Message(ByVal Reponse As DialogResult, Optional ByVal Texte As List(Of String) = Nothing)
+            Attentes.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(AddressOf Est_Message, Sub(f)
+                                                                                                               If Texte IsNot Nothing Then Texte.Add(Texte_Message(f))
+                                                                                                               f.DialogResult = Reponse
+                                                                                                           End Sub))
+        End Sub
+
+        Private Shared Function Est_Message(ByVal f As Form) As Boolean
+            Return f.GetType().Name = "MessageBoxForm"
+        End Function
+
+        Private Shared Function Texte_Message(ByVal f As Form) As String
+            Return CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+        End Function
+
+        ''' <summary>Runs the window messages until Condition holds (or 10 s pass).</summary>
+        Protected Shared Sub Attendre(ByVal Condition As Func(Of Boolean))
+            Dim Limite As DateTime = DateTime.Now.AddSeconds(10)
+            Do Until Condition() OrElse DateTime.Now > Limite
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            Loop
+            Application.DoEvents()
+        End Sub
+
+        Private Sub Surveiller(ByVal sender As Object, ByVal e As EventArgs)
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If Not f.Visible Then Continue For
+                If TypeOf f Is Global.WebzDitor.Deboguer Then
+                    Dim Err As Exception = CType(f, Global.WebzDitor.Deboguer).Err
+                    Imprevus.Add("Deboguer: " & If(Err Is Nothing, "", Err.ToString()))
+                    f.Close()
+                    Continue For
+                End If
+                Dim Attente = Attentes.FirstOrDefault(Function(a) a.Key.Invoke(f))
+                If Attente.Key IsNot Nothing Then
+                    Attentes.Remove(Attente)
+                    Attente.Value.Invoke(f)
+                ElseIf Est_Message(f) Then
+                    If Not Fin Then Imprevus.Add("Message: " & Texte_Message(f))
+                    f.DialogResult = DialogResult.No
+                End If
+            Next
+        End Sub
+
+        ''' <summary>Opens files as the program does (Class_Fichier.Ouvrir_Document) and returns the active document.</summary>
+        Protected Function Ouvrir(ParamArray Chemins() As String) As Form
+            Global.WebzDitor.Class_Fichier.Ouvrir_Document(Chemins, Chemins.Select(Function(c) Path.GetFileName(c)).ToArray())
+            Application.DoEvents()
+            Return Fenetre.ActiveMdiChild
+        End Function
+
+        ''' <summary>A file of the test's folder holding Texte.</summary>
+        Protected Function Fichier(ByVal Nom As String, ByVal Texte As String) As String
+            Dim Chemin As String = Path.Combine(Dossier, Nom)
+            File.WriteAllText(Chemin, Texte)
+            Return Chemin
+        End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Fin = True
+            Try
+                If Not Fenetre.IsDisposed Then Fenetre.Dispose()
+                Application.DoEvents()
+            Finally
+                Surveillance.Stop()
+                Surveillance.Dispose()
+                Try
+                    Directory.Delete(Dossier, True)
+                Catch
+                End Try
+            End Try
+            Assert.True(Imprevus.Count = 0, String.Join(Environment.NewLine, Imprevus))
+            Assert.True(Attentes.Count = 0, "A window the test waited for did not open.")
+        End Sub
+
+    End Class
+
+End Namespace
