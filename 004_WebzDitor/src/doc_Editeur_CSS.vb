@@ -133,15 +133,16 @@ Public Class doc_Editeur_CSS
             Else
                 Form1.Enregistrer_Document_SaveFileDialog.Title = LANGUAGEs.Val25 & " " & NomFichier
                 If Form1.Enregistrer_Document_SaveFileDialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                    ' The chosen path is split at "\": "C:\site\style.css" gives NomFichier
+                    ' The chosen path is split at "\" (or "/", as the dialog gives it under Mono):
+                    ' "C:\site\style.css" gives NomFichier
                     ' "style.css" and DossierFichier "C:\site". The temp name becomes
                     ' "C:\site\style.css_tmp". NomDossierTemporaireFichier is left unchanged, so
                     ' undo keeps the same folder.
-                    Dim tmp_split() As String = Form1.Enregistrer_Document_SaveFileDialog.FileName.Split("\")
+                    Dim tmp_split() As String = Form1.Enregistrer_Document_SaveFileDialog.FileName.Split("\"c, "/"c)
                     Dim tmp_Nom_Fichier As String = tmp_split(tmp_split.Length - 1)
                     Dim tmp_Nom_Complet_Fichier As String = Form1.Enregistrer_Document_SaveFileDialog.FileName
                     Dim tmp_Nom_Complet_Temporaire_Fichier As String = tmp_Nom_Complet_Fichier & "_tmp"
-                    Dim tmp_Dossier_Fichier As String = Replace(Form1.Enregistrer_Document_SaveFileDialog.FileName, "\" & tmp_Nom_Fichier, "")
+                    Dim tmp_Dossier_Fichier As String = Form1.Enregistrer_Document_SaveFileDialog.FileName.Substring(0, Form1.Enregistrer_Document_SaveFileDialog.FileName.Length - tmp_Nom_Fichier.Length - 1)
                     DossierFichier = tmp_Dossier_Fichier
                     NomFichier = tmp_Nom_Fichier
                     NomCompletFichier = tmp_Nom_Complet_Fichier
@@ -162,11 +163,11 @@ Public Class doc_Editeur_CSS
             Form1.Enregistrer_Document_SaveFileDialog.Title = LANGUAGEs.Val25 & " " & NomFichier
             If Form1.Enregistrer_Document_SaveFileDialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 ' Same path derivation as the branch above.
-                Dim tmp_split() As String = Form1.Enregistrer_Document_SaveFileDialog.FileName.Split("\")
+                Dim tmp_split() As String = Form1.Enregistrer_Document_SaveFileDialog.FileName.Split("\"c, "/"c)
                 Dim tmp_Nom_Fichier As String = tmp_split(tmp_split.Length - 1)
                 Dim tmp_Nom_Complet_Fichier As String = Form1.Enregistrer_Document_SaveFileDialog.FileName
                 Dim tmp_Nom_Complet_Temporaire_Fichier As String = tmp_Nom_Complet_Fichier & "_tmp"
-                Dim tmp_Dossier_Fichier As String = Replace(Form1.Enregistrer_Document_SaveFileDialog.FileName, "\" & tmp_Nom_Fichier, "")
+                Dim tmp_Dossier_Fichier As String = Form1.Enregistrer_Document_SaveFileDialog.FileName.Substring(0, Form1.Enregistrer_Document_SaveFileDialog.FileName.Length - tmp_Nom_Fichier.Length - 1)
                 DossierFichier = tmp_Dossier_Fichier
                 NomFichier = tmp_Nom_Fichier
                 NomCompletFichier = tmp_Nom_Complet_Fichier

@@ -42,6 +42,28 @@ Namespace Menus
             Attentes.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) Action(CType(f, T))))
         End Sub
 
+        ''' <summary>The next visible window for which Condition holds gets Action (once).</summary>
+        Protected Sub Quand(ByVal Condition As Func(Of Form, Boolean), ByVal Action As Action(Of Form))
+            Attentes.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Condition, Action))
+        End Sub
+
+        ''' <summary>
+        ''' When Dialogue (an open or save dialog) shows, Chemin is typed as its file name and
+        ''' confirmed; with Chemin Nothing the dialog is cancelled.
+        ''' </summary>
+        Protected Sub Quand_Dialogue_Fichier(ByVal Dialogue As FileDialog, ByVal Chemin As String)
+            Dim Champ As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+            Quand(Function(f) f Is GetType(FileDialog).GetField("form", Champ).GetValue(Dialogue),
+                  Sub(f)
+                      If Chemin Is Nothing Then
+                          CType(GetType(FileDialog).GetField("cancelButton", Champ).GetValue(Dialogue), Button).PerformClick()
+                      Else
+                          CType(GetType(FileDialog).GetField("fileNameComboBox", Champ).GetValue(Dialogue), ComboBox).Text = Chemin
+                          CType(GetType(FileDialog).GetField("openSaveButton", Champ).GetValue(Dialogue), Button).PerformClick()
+                      End If
+                  End Sub)
+        End Sub
+
         ''' <summary>The next message box is answered with Reponse; its text goes to Texte.</summary>
         Protected Sub Quand_Message(ByVal Reponse As DialogResult, Optional ByVal Texte As List(Of String) = Nothing)
             Attentes.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(AddressOf Est_Message, Sub(f)
@@ -80,7 +102,11 @@ Namespace Menus
                 Dim Attente = Attentes.FirstOrDefault(Function(a) a.Key.Invoke(f))
                 If Attente.Key IsNot Nothing Then
                     Attentes.Remove(Attente)
-                    Attente.Value.Invoke(f)
+                    Try
+                        Attente.Value.Invoke(f)
+                    Catch ex As Exception
+                        Imprevus.Add("In the test's action on " & f.Text & ": " & ex.ToString())
+                    End Try
                 ElseIf Est_Message(f) Then
                     If Not Fin Then Imprevus.Add("Message: " & Texte_Message(f))
                     f.DialogResult = DialogResult.No
@@ -107,6 +133,16 @@ Namespace Menus
             Try
                 If Not Fenetre.IsDisposed Then Fenetre.Dispose()
                 Application.DoEvents()
+                ' The next test finds the program folder as shipped: no undo files in temp (they
+                ' would be offered for recovery), config as installed.
+                Dim Temp As String = Path.Combine(Application.StartupPath, "temp")
+                If Directory.Exists(Temp) Then Directory.Delete(Temp, True)
+                Dim Config As String = Path.Combine(Application.StartupPath, "config")
+                Directory.Delete(Config, True)
+                Directory.CreateDirectory(Config)
+                For Each Original As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "config"))
+                    File.Copy(Original, Path.Combine(Config, Path.GetFileName(Original)))
+                Next
             Finally
                 Surveillance.Stop()
                 Surveillance.Dispose()
