@@ -35,8 +35,9 @@ Public Class Class_Fichier
                 Dim Resulat As String = Nothing
 
                 'Separation du chemin
-                Dim Chm As String() = Split(Ctrl.FileName, "\")
-                Dim Chm_Sup As String() = Split(FileName_Complete, "\")
+                ' At "\", or at "/" as the dialog gives the path under Mono.
+                Dim Chm As String() = Ctrl.FileName.Split("\"c, "/"c)
+                Dim Chm_Sup As String() = FileName_Complete.Split("\"c, "/"c)
 
                 If Chm.Length - 1 >= Chm_Sup.Length - 1 Then
                     For i = 0 To Chm.Length - 1

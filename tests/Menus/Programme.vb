@@ -23,6 +23,7 @@ Namespace Menus
         Private ReadOnly Imprevus As New List(Of String)
         Private ReadOnly Attentes As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
         Private ReadOnly Surveillance As New Timer With {.Interval = 50}
+        Private ReadOnly Ouvertes As New Dictionary(Of Form, DateTime)
         Private Fin As Boolean
 
         Protected Sub New()
@@ -48,21 +49,36 @@ Namespace Menus
         End Sub
 
         ''' <summary>
+        ''' When the window of Dialogue (a WinForms dialog: file, colour...) shows, Action gets the
+        ''' dialog and its window.
+        ''' </summary>
+        Protected Sub Quand_Dialogue(Of T As CommonDialog)(ByVal Dialogue As T, ByVal Action As Action(Of T, Form))
+            Quand(Function(f) f Is Champ_Prive(Dialogue, "form"), Sub(f) Action(Dialogue, f))
+        End Sub
+
+        ''' <summary>
         ''' When Dialogue (an open or save dialog) shows, Chemin is typed as its file name and
         ''' confirmed; with Chemin Nothing the dialog is cancelled.
         ''' </summary>
         Protected Sub Quand_Dialogue_Fichier(ByVal Dialogue As FileDialog, ByVal Chemin As String)
-            Dim Champ As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-            Quand(Function(f) f Is GetType(FileDialog).GetField("form", Champ).GetValue(Dialogue),
-                  Sub(f)
-                      If Chemin Is Nothing Then
-                          CType(GetType(FileDialog).GetField("cancelButton", Champ).GetValue(Dialogue), Button).PerformClick()
-                      Else
-                          CType(GetType(FileDialog).GetField("fileNameComboBox", Champ).GetValue(Dialogue), ComboBox).Text = Chemin
-                          CType(GetType(FileDialog).GetField("openSaveButton", Champ).GetValue(Dialogue), Button).PerformClick()
-                      End If
-                  End Sub)
+            Quand_Dialogue(Dialogue, Sub(d, f)
+                                         If Chemin Is Nothing Then
+                                             CType(Champ_Prive(d, "cancelButton"), Button).PerformClick()
+                                         Else
+                                             CType(Champ_Prive(d, "fileNameComboBox"), ComboBox).Text = Chemin
+                                             CType(Champ_Prive(d, "openSaveButton"), Button).PerformClick()
+                                         End If
+                                     End Sub)
         End Sub
+
+        ''' <summary>A private field of Objet or of its base classes (Mono builds its dialogs' windows in code).</summary>
+        Protected Shared Function Champ_Prive(ByVal Objet As Object, ByVal Nom As String) As Object
+            Dim Type As Type = Objet.GetType()
+            Do Until Type.GetField(Nom, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly) IsNot Nothing
+                Type = Type.BaseType
+            Loop
+            Return Type.GetField(Nom, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(Objet)
+        End Function
 
         ''' <summary>The next message box is answered with Reponse; its text goes to Texte.</summary>
         Protected Sub Quand_Message(ByVal Reponse As DialogResult, Optional ByVal Texte As List(Of String) = Nothing)
@@ -93,6 +109,14 @@ Namespace Menus
         Private Sub Surveiller(ByVal sender As Object, ByVal e As EventArgs)
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
                 If Not f.Visible Then Continue For
+                ' A modal window nobody closes would stop the run: after 20 s it is closed, and the test fails.
+                If f.Modal AndAlso Not Ouvertes.ContainsKey(f) Then Ouvertes(f) = DateTime.Now
+                If f.Modal AndAlso DateTime.Now - Ouvertes(f) > TimeSpan.FromSeconds(20) Then
+                    Imprevus.Add("Left open: " & f.GetType().FullName & " " & f.Text)
+                    f.DialogResult = DialogResult.Cancel
+                    f.Close()
+                    Continue For
+                End If
                 If TypeOf f Is Global.WebzDitor.Deboguer Then
                     Dim Err As Exception = CType(f, Global.WebzDitor.Deboguer).Err
                     Imprevus.Add("Deboguer: " & If(Err Is Nothing, "", Err.ToString()))
