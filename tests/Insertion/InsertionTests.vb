@@ -64,6 +64,20 @@ Namespace Insertion
                                                                            End Sub))
         End Sub
 
+        ''' <summary>Parcourir: a picture beside the page is given relative to it (the file dialog is modal, so the clicks run after the dialog shows).</summary>
+        <Fact>
+        Public Sub Image_parcourir_donne_la_source_relative_a_la_page()
+            Quand_Dialogue_Fichier(Global.WebzDitor.My.MyProject.Forms.Insertion_Image.OpenFileDialog1, Fichier("logo.png", ""))
+            Assert.Equal("<img src=""logo.png"" alt="""" />",
+                Inserer(Of Insertion_Image)(Fenetre.ImageToolStripMenuItem, Sub(d)
+                                                                               d.TextBox1.Text = "" : d.TextBox2.Text = "" : d.TextBox3.Text = "" : d.TextBox4.Text = ""
+                                                                               d.BeginInvoke(New MethodInvoker(Sub()
+                                                                                                                   d.Button1.PerformClick()
+                                                                                                                   d.OK_Button.PerformClick()
+                                                                                                               End Sub))
+                                                                           End Sub))
+        End Sub
+
         <Fact>
         Public Sub Flash_ecrit_un_object_avec_son_film()
             Assert.Equal("<object type=""application/x-shockwave-flash"" data=""anim.swf"">" & Environment.NewLine &
