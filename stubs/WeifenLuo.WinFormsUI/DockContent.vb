@@ -163,6 +163,10 @@ Namespace WeifenLuo.WinFormsUI
             MyBase.Show()
         End Sub
 
+        Friend Sub Activer()
+            OnActivated(EventArgs.Empty)
+        End Sub
+
         Friend Sub CacherForme()
             MyBase.Hide()
         End Sub

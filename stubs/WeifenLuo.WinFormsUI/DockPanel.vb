@@ -84,6 +84,9 @@ Namespace WeifenLuo.WinFormsUI
         Private Sub Forme_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs)
             m_Barre.Actif = TryCast(m_Forme.ActiveMdiChild, DockContent)
             m_Barre.Invalidate()
+            ' Mono raises Activated on an MDI child only while its main window has the focus, which
+            ' no window manager gives it under Xvfb: the document is activated all the same.
+            If m_Barre.Actif IsNot Nothing AndAlso Form.ActiveForm IsNot m_Forme Then m_Barre.Actif.Activer()
         End Sub
 
         Friend Sub Inscrire(ByVal c As DockContent)

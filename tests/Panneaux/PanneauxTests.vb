@@ -40,10 +40,8 @@ Namespace Panneaux
             Attendre(Function() Groupe(0) = "h1")
             Assert.Equal({"h1", "", ""}, {Groupe(0), Groupe(1), Groupe(2)})
 
-            ' Back to the first sheet, as its tab does. Under Xvfb no window manager gives the main
-            ' window the focus, and Mono then raises no Activated for an MDI child: it is raised here.
+            ' Back to the first sheet, as its tab does.
             A.Activate()
-            GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(A, {EventArgs.Empty})
             Attendre(Function() Groupe(1) = ".note")
             Assert.Equal({"p", ".note", "#menu"}, {Groupe(0), Groupe(1), Groupe(2)})
 
