@@ -7,9 +7,9 @@ Public Class Class_Fichier
 #Region "RECUPERER SEULEMENT LE NOM DU FICHIER SANS EXTENSION"
     Public Shared Function Recuperer_Nom_Fichier(Optional ByVal Valeur_Actuel As String = "") As String
         Try
-            ' Returns the text after the last backslash, extension included; a path with no
-            ' backslash comes back whole.
-            Dim Valeur As String() = Split(Valeur_Actuel, "\")
+            ' Returns the text after the last backslash, or slash as Mono gives paths, extension
+            ' included; a path with neither comes back whole.
+            Dim Valeur As String() = Split(Replace(Valeur_Actuel, "/", "\"), "\")
             Return Valeur(Valeur.Length - 1)
         Catch ex As Exception
             Deboguer.Err = ex
