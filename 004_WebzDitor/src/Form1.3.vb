@@ -360,12 +360,12 @@ Partial Public Class Form1
         Loop
         My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\config\tools")
         For Each File_Tools As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\config\tools")
-            Dim File_Tools_Separate() = Split(File_Tools, "\")
+            Dim File_Tools_Separate() = File_Tools.Split("\"c, "/"c)
             Dim File_Tools_Path = System.IO.File.ReadAllText(File_Tools)
             'Ajout Icone
             Dim MenuTool As New ToolStripMenuItem
-            ' The last segment after "\" is the file name, so "...\config\tools\Editor" gives
-            ' "Editor".
+            ' The last segment after "\" (or "/", as Mono gives the path) is the file name, so
+            ' "...\config\tools\Editor" gives "Editor".
             MenuTool.Text = File_Tools_Separate(File_Tools_Separate.Length - 1)
             MenuTool.ToolTipText = File_Tools_Path
             If IO.File.Exists(MenuTool.ToolTipText) Then
@@ -376,7 +376,12 @@ Partial Public Class Form1
                 listeic.ColorDepth = ColorDepth.Depth32Bit
                 ' Called with index -1, ExtractIcon returns the number of icons in the file
                 ' rather than an icon handle, so this value is a count.
-                Dim hIcon As IntPtr = ExtractIcon(Handle, MenuTool.ToolTipText, -1)
+                Dim hIcon As IntPtr = IntPtr.Zero
+                Try
+                    hIcon = ExtractIcon(Handle, MenuTool.ToolTipText, -1)
+                Catch ex As DllNotFoundException
+                    ' No shell32 outside Windows (Mono): the tool is listed without an icon.
+                End Try
                 ' A count of zero means the file holds no icons, and the menu item is then
                 ' left without an image.
                 If hIcon.ToInt32 <> 0 Then

@@ -42,9 +42,9 @@ Public Class Modifier_outils_externes
             ListBox1.Items.Clear()
             Dim INT() As String = Nothing
             For Each files As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\config\tools\", FileIO.SearchOption.SearchTopLevelOnly)
-                ' Keeps only the text after the last backslash, e.g.
-                ' "C:\App\config\tools\Bloc-notes" gives "Bloc-notes".
-                INT = files.Split("\")
+                ' Keeps only the text after the last backslash (or slash, as Mono gives the path),
+                ' e.g. "C:\App\config\tools\Bloc-notes" gives "Bloc-notes".
+                INT = files.Split("\"c, "/"c)
                 ListBox1.Items.Add(INT(INT.Length - 1))
             Next
         Catch ex As Exception
@@ -86,7 +86,7 @@ Public Class Modifier_outils_externes
             ListBox1.Items.Clear()
             Dim INT() As String = Nothing
             For Each files As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\config\tools\", FileIO.SearchOption.SearchTopLevelOnly)
-                INT = files.Split("\")
+                INT = files.Split("\"c, "/"c)
                 ListBox1.Items.Add(INT(INT.Length - 1))
             Next
         Catch ex As Exception

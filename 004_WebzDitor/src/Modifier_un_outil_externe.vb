@@ -22,7 +22,7 @@ Public Class Modifier_un_outil_externe
                 Modifier_outils_externes.ListBox1.Items.Clear()
                 Dim INT() As String = Nothing
                 For Each files As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\config\tools\", FileIO.SearchOption.SearchTopLevelOnly)
-                    INT = files.Split("\")
+                    INT = files.Split("\"c, "/"c)
                     Modifier_outils_externes.ListBox1.Items.Add(INT(INT.Length - 1))
                 Next
                 DialogResult = Windows.Forms.DialogResult.OK

@@ -29,9 +29,9 @@ Public Class Nouveau_outil_externe
                 Modifier_outils_externes.ListBox1.Items.Clear()
                 Dim TXT() As String = Nothing
                 For Each OBJET As String In My.Computer.FileSystem.GetFiles(Application.StartupPath + "\config\tools\", FileIO.SearchOption.SearchTopLevelOnly)
-                    ' Only the last path segment is listed, e.g. "...\config\tools\Editeur" shows
-                    ' as "Editeur".
-                    TXT = OBJET.Split("\")
+                    ' Only the last path segment (after "\", or "/" under Mono) is listed, e.g.
+                    ' "...\config\tools\Editeur" shows as "Editeur".
+                    TXT = OBJET.Split("\"c, "/"c)
                     Modifier_outils_externes.ListBox1.Items.Add(TXT(TXT.Length - 1))
                 Next
 

@@ -24,6 +24,7 @@ Namespace Menus
         Private ReadOnly Attentes As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
         Private ReadOnly Surveillance As New Timer With {.Interval = 50}
         Private ReadOnly Ouvertes As New Dictionary(Of Form, DateTime)
+        Private ReadOnly Traitees As New HashSet(Of Form)
         Private Fin As Boolean
 
         Protected Sub New()
@@ -58,9 +59,11 @@ Namespace Menus
 
         ''' <summary>
         ''' When Dialogue (an open or save dialog) shows, Chemin is typed as its file name and
-        ''' confirmed; with Chemin Nothing the dialog is cancelled.
+        ''' confirmed; with Chemin Nothing the dialog is cancelled. It opens on Chemin's folder.
         ''' </summary>
         Protected Sub Quand_Dialogue_Fichier(ByVal Dialogue As FileDialog, ByVal Chemin As String)
+            ' Mono's dialog otherwise opens on the last folder it saw or on a Desktop that may be missing.
+            Dialogue.InitialDirectory = If(Chemin Is Nothing, Dossier, Path.GetDirectoryName(Chemin))
             Quand_Dialogue(Dialogue, Sub(d, f)
                                          If Chemin Is Nothing Then
                                              CType(Champ_Prive(d, "cancelButton"), Button).PerformClick()
@@ -123,19 +126,28 @@ Namespace Menus
                     f.Close()
                     Continue For
                 End If
+                If Traitees.Contains(f) Then Continue For
                 Dim Attente = Attentes.FirstOrDefault(Function(a) a.Key.Invoke(f))
                 If Attente.Key IsNot Nothing Then
                     Attentes.Remove(Attente)
-                    Try
-                        Attente.Value.Invoke(f)
-                    Catch ex As Exception
-                        Imprevus.Add("In the test's action on " & f.Text & ": " & ex.ToString())
-                    End Try
+                    ' The action runs after this tick, so that the windows it opens are watched too.
+                    Traitees.Add(f)
+                    f.BeginInvoke(New MethodInvoker(Sub() Executer(Attente.Value, f)))
                 ElseIf Est_Message(f) Then
                     If Not Fin Then Imprevus.Add("Message: " & Texte_Message(f))
                     f.DialogResult = DialogResult.No
                 End If
             Next
+        End Sub
+
+        Private Sub Executer(ByVal Action As Action(Of Form), ByVal f As Form)
+            Try
+                Action.Invoke(f)
+            Catch ex As Exception
+                Imprevus.Add("In the test's action on " & f.Text & ": " & ex.ToString())
+            Finally
+                Traitees.Remove(f)
+            End Try
         End Sub
 
         ''' <summary>Opens files as the program does (Class_Fichier.Ouvrir_Document) and returns the active document.</summary>
