@@ -23,6 +23,8 @@ Public Class Configuration_Environement
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Try
             Option_WebzDitor.Language = ComboBox1.Text
+            ' A copy without its config\ folder gets it here, so the options and then the sites file are written.
+            My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\config")
             Class_Option.Enregistrer_Option()
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
