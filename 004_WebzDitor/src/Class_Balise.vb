@@ -12,7 +12,7 @@ Public Class Class_Balise
     ''' value the tag gives it. Identifier_Balise keeps the tag name for
     ''' HTML_PHP_Ecriture.Modifier_Balise.
     ''' </summary>
-    Public Shared Function Inspecter_Balise(ByVal HTML As String, ByVal Position As Integer)
+    Public Shared Sub Inspecter_Balise(ByVal HTML As String, ByVal Position As Integer)
         Form1.Inspecteurs.PropertyGrids1.Item.Clear()
         Dim Balise As String = HTML_PHP_Lecture.Recuperer_Balise_Actuel(HTML, Position)
         If Balise <> Nothing Then
@@ -39,7 +39,6 @@ Public Class Class_Balise
             End If
         End If
         Form1.Inspecteurs.PropertyGrids1.Refresh()
-        Return Nothing
-    End Function
+    End Sub
 
 End Class
