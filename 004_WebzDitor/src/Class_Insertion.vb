@@ -10,13 +10,8 @@ Public Class Class_Insertion
     ''' </summary>
     Public Shared Sub Ecrire(ByVal Code As String)
         Try
-            If TypeOf Form1.ActiveMdiChild Is doc_Editeur_HTML Then
-                CType(Form1.ActiveMdiChild, doc_Editeur_HTML).Ecrire(Code)
-            ElseIf TypeOf Form1.ActiveMdiChild Is doc_Editeur_JSP Then
-                CType(Form1.ActiveMdiChild, doc_Editeur_JSP).Ecrire(Code)
-            ElseIf TypeOf Form1.ActiveMdiChild Is doc_Editeur_PHP Then
-                CType(Form1.ActiveMdiChild, doc_Editeur_PHP).Ecrire(Code)
-            End If
+            ' The HTML, JSP and PHP editors share doc_Editeur_Balise.
+            If TypeOf Form1.ActiveMdiChild Is doc_Editeur_Balise Then CType(Form1.ActiveMdiChild, doc_Editeur_Balise).Ecrire(Code)
         Catch ex As Exception
             Deboguer.Err = ex : Deboguer.ShowDialog()
         End Try

@@ -208,20 +208,12 @@ Public Class box_Validation
     ''' Nothing when another kind of document, or none, is active.
     ''' </summary>
     Private Function Editeur_Actif(ByRef Dossier As String, ByRef Nom As String) As CyvoLio.Windows.Forms.CodeEditorControl
-        If TypeOf Form1.ActiveMdiChild Is doc_Editeur_HTML Then
-            Dossier = CType(Form1.ActiveMdiChild, doc_Editeur_HTML).DossierFichier
-            Nom = CType(Form1.ActiveMdiChild, doc_Editeur_HTML).NomFichier
-            Return CType(Form1.ActiveMdiChild, doc_Editeur_HTML).CodeEditorControl1
-        ElseIf TypeOf Form1.ActiveMdiChild Is doc_Editeur_PHP Then
-            Dossier = CType(Form1.ActiveMdiChild, doc_Editeur_PHP).DossierFichier
-            Nom = CType(Form1.ActiveMdiChild, doc_Editeur_PHP).NomFichier
-            Return CType(Form1.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1
-        ElseIf TypeOf Form1.ActiveMdiChild Is doc_Editeur_JSP Then
-            Dossier = CType(Form1.ActiveMdiChild, doc_Editeur_JSP).DossierFichier
-            Nom = CType(Form1.ActiveMdiChild, doc_Editeur_JSP).NomFichier
-            Return CType(Form1.ActiveMdiChild, doc_Editeur_JSP).CodeEditorControl1
-        End If
-        Return Nothing
+        ' The HTML, PHP and JSP editors share doc_Editeur_Balise.
+        Dim Editeur As doc_Editeur_Balise = TryCast(Form1.ActiveMdiChild, doc_Editeur_Balise)
+        If Editeur Is Nothing Then Return Nothing
+        Dossier = Editeur.DossierFichier
+        Nom = Editeur.NomFichier
+        Return Editeur.CodeEditorControl1
     End Function
 
     Private Shared Function Ajouter(ByVal Liste As ListView, ByVal ParamArray Textes() As String) As ListViewItem
