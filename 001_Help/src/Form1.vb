@@ -4,7 +4,7 @@ Public Class Form1
         'Ouvrir la première page de l'aide (dossier help à côté de Help.exe)
         Dim page As New doc_Naviguateur
         ' doc_Naviguateur navigates only in its Load, so the address is set before it is shown.
-        page.Adresse = "file:///" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "help\index.html")
+        page.Adresse = "file:///" & Application.StartupPath & "\help\index.html"
         page.Show(DockPanel)
     End Sub
 End Class

@@ -76,6 +76,7 @@ Namespace Skybound.Gecko
             Dim Titre As Match = Regex.Match(Contenu, "<title[^>]*>(.*?)</title>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             _DocumentTitle = If(Titre.Success, WebUtility.HtmlDecode(Titre.Groups(1).Value).Trim(), "")
             Page.Text = Texte_Page(Contenu)
+            Page.Select(0, 0)
             RaiseEvent DocumentCompleted(Me, EventArgs.Empty)
         End Sub
 
