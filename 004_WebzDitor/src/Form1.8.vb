@@ -36,7 +36,7 @@ Partial Public Class Form1
 
             ' When Help.exe is missing beside the application, the command silently does nothing.
             If System.IO.File.Exists(Application.StartupPath & "\Help.exe") = True Then
-                Process.Start(Application.StartupPath & "\Help.exe")
+                Process.Start(System.IO.Path.Combine(Application.StartupPath, "Help.exe"))
             End If
 
         Catch EX As Exception

@@ -151,8 +151,13 @@ Namespace Menus
 
                 Assert.NotNull(Lance)
                 Assert.Contains(Path.Combine(Application.StartupPath, "Help.exe"), Ligne_De_Commande(Lance.Id).Replace("\", "/"))
+                ' Help has loaded its window when it maps the browser's assembly, and it is still running then.
+                Attendre(Function() Lance.HasExited OrElse Assemblees(Lance.Id).Contains("Skybound.Gecko.dll"))
+                Threading.Thread.Sleep(1000)
+                Assert.False(Lance.HasExited, "Help.exe ended at once.")
+                Assert.Contains("Skybound.Gecko.dll", Assemblees(Lance.Id))
             Finally
-                If Lance IsNot Nothing Then
+                If Lance IsNot Nothing AndAlso Not Lance.HasExited Then
                     Lance.Kill()
                     Lance.WaitForExit(5000)
                 End If
@@ -168,6 +173,15 @@ Namespace Menus
                 Return CInt(File.ReadAllText("/proc/" & Id & "/stat").Split(")"c).Last().Trim().Split(" "c)(1))
             Catch
                 Return 0
+            End Try
+        End Function
+
+        ''' <summary>The files mapped by the process Id (Linux), its loaded assemblies among them; "" when it is gone.</summary>
+        Private Shared Function Assemblees(ByVal Id As Integer) As String
+            Try
+                Return File.ReadAllText("/proc/" & Id & "/maps")
+            Catch
+                Return ""
             End Try
         End Function
 
