@@ -309,12 +309,13 @@ Public Class box_Rechercher_Remplacer
                     CType(Form1.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Selection.Text = TextBox2.Text
                     Remplacer = False
                 End If
+                ' The next search starts right after the replacement text.
+                POSITION += TextBox2.Text.Length - TextBox1.Text.Length
 
             Else
-                Me.Rechercher_Document_Actif()
-                ' The flag is set whatever the search found, so the next click always takes the
-                ' replace branch.
-                Remplacer = True
+                ' The flag is set only when the search selected a match; at the end of the
+                ' document the next click searches again from the top.
+                Remplacer = Not Me.Rechercher_Document_Actif()
             End If
         Catch ex As Exception
             Deboguer.Err = ex
@@ -355,7 +356,8 @@ Public Class box_Rechercher_Remplacer
 
             ' Each search selects the next match and each pass replaces that selection. The loop
             ' ends when the search reports the end of the document. The document text is read
-            ' again on every search, so later matches are found in the text as already changed.
+            ' again on every search, so later matches are found in the text as already changed,
+            ' from right after the replacement text.
             Do Until Rechercher_Document_Actif()
                 If TypeOf Form1.ActiveMdiChild Is doc_Editeur_HTML Then
                     CType(Form1.ActiveMdiChild, doc_Editeur_HTML).CodeEditorControl1.Selection.Text = TextBox2.Text
@@ -372,6 +374,7 @@ Public Class box_Rechercher_Remplacer
                 ElseIf TypeOf Form1.ActiveMdiChild Is doc_Editeur_PHP Then
                     CType(Form1.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Selection.Text = TextBox2.Text
                 End If
+                POSITION += TextBox2.Text.Length - TextBox1.Text.Length
             Loop
         Catch ex As Exception
             Deboguer.Err = ex

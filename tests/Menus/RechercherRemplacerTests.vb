@@ -44,25 +44,41 @@ Namespace Menus
         End Sub
 
         <Fact>
-        Public Sub Remplacer_trouve_puis_remplace_l_occurrence_trouvee()
-            Preparer("a b A c", "b", "xy")
+        Public Sub Remplacer_trouve_puis_remplace_l_occurrence_trouvee_et_cherche_apres_le_remplacement()
+            Preparer("chien chienx", "chien", "c")
 
             Fenetre.Rechercher_Remplacer.ToolStripButton2.PerformClick()
             Dim Trouve As String = Document.CodeEditorControl1.Selection.Text
             Fenetre.Rechercher_Remplacer.ToolStripButton2.PerformClick()
+            Dim Texte As String = Document.CodeEditorControl1.Document.Text
+            Fenetre.Rechercher_Remplacer.ToolStripButton2.PerformClick()
 
-            Assert.Equal("b", Trouve)
-            Assert.Equal("a xy A c", Document.CodeEditorControl1.Document.Text)
+            Assert.Equal("chien", Trouve)
+            Assert.Equal("c chienx", Texte)
+            Assert.Equal(2, Document.CodeEditorControl1.Selection.SelStart)
+            Assert.Equal("chien", Document.CodeEditorControl1.Selection.Text)
+        End Sub
+
+        <Fact>
+        Public Sub Remplacer_sans_occurrence_n_ecrit_rien()
+            Preparer("a b A c", "zz", "x")
+            Quand_Message(DialogResult.OK)
+            Quand_Message(DialogResult.OK)
+
+            Fenetre.Rechercher_Remplacer.ToolStripButton2.PerformClick()
+            Fenetre.Rechercher_Remplacer.ToolStripButton2.PerformClick()
+
+            Assert.Equal("a b A c", Document.CodeEditorControl1.Document.Text)
         End Sub
 
         <Fact>
         Public Sub Remplacer_tout_remplace_chaque_occurrence()
-            Preparer("a b A c", "a", "x")
+            Preparer("chien chienx chienx", "chien", "c")
             Quand_Message(DialogResult.OK)
 
             Fenetre.Rechercher_Remplacer.ToolStripButton3.PerformClick()
 
-            Assert.Equal("x b x c", Document.CodeEditorControl1.Document.Text)
+            Assert.Equal("c cx cx", Document.CodeEditorControl1.Document.Text)
         End Sub
 
     End Class
