@@ -30,22 +30,20 @@ Public Class Recuperer_fichier_non_enregistrer
             Dim x As String
             Dim d() As String
             Dim t() As String = {}
-            Dim n As Integer = 0
             For Each items In ListView1.Items
                 If DirectCast(items, ListViewItem).Checked Then
+                    ' Each entry looks for its own highest snapshot number.
+                    Dim n As Integer = 0
                     ' Only files directly inside the Tag folder are scanned, not its subfolders.
                     For Each nameFile In My.Computer.FileSystem.GetFiles(CStr(DirectCast(items, ListViewItem).Tag), FileIO.SearchOption.SearchTopLevelOnly)
                         x = Class_Fichier.Recuperer_Nom_Fichier(nameFile)
-                        ' Any file whose name begins with the entry text counts as one of its
-                        ' backups.
-                        If x.StartsWith(DirectCast(items, ListViewItem).Text) Then
-                            ' Backups are named as the file name, then "ANU", then a number. For
-                            ' "page.htmlANU3" the last piece is "3". A name without "ANU" stays
-                            ' whole as the last piece.
+                        ' Only the undo snapshots count: the entry text, then "ANU", then a
+                        ' number (the redo snapshots, "RET", are passed over).
+                        If x.StartsWith(DirectCast(items, ListViewItem).Text & "ANU") Then
+                            ' For "page.htmlANU3" the last piece is "3".
                             d = Split(x, "ANU")
-                            ' CInt throws when the last piece is not a number, which ends the
-                            ' whole loop. A suffix replaces n only when it is larger, so n stays 0
-                            ' when no suffix is above 0.
+                            ' A suffix replaces n only when it is larger, so n stays 0 when no
+                            ' suffix is above 0.
                             If CInt(d(d.Length - 1)) > n Then 'on vérifie si le sufixe est plus grand
                                 n = CInt(d(d.Length - 1)) 'on le met avec la grande taille
                             End If
@@ -65,11 +63,13 @@ Public Class Recuperer_fichier_non_enregistrer
                         ' order.
                         doc.FinishLoad = False
                         doc.DossierFichier = ""
-                        ' The document gets no folder or full path. The name with a trailing "*"
-                        ' is used as both tab and window text.
+                        ' The document gets no folder or full path, and a folder of its own for
+                        ' its undo snapshots. The name with a trailing "*" is used as both tab and
+                        ' window text.
                         doc.NomFichier = DirectCast(items, ListViewItem).Text & "*"
                         doc.NomCompletFichier = ""
                         doc.NomCompletTemporaireFichier = "_tmp"
+                        doc.NomDossierTemporaireFichier = Guid.NewGuid.ToString
                         doc.Modifier = False
                         doc.Annuler = False
                         doc.Retablir = False
@@ -88,6 +88,7 @@ Public Class Recuperer_fichier_non_enregistrer
                         doc.NomFichier = DirectCast(items, ListViewItem).Text & "*"
                         doc.NomCompletFichier = ""
                         doc.NomCompletTemporaireFichier = "_tmp"
+                        doc.NomDossierTemporaireFichier = Guid.NewGuid.ToString
                         doc.Modifier = False
                         doc.Annuler = False
                         doc.Retablir = False
@@ -105,6 +106,7 @@ Public Class Recuperer_fichier_non_enregistrer
                         doc.NomFichier = DirectCast(items, ListViewItem).Text & "*"
                         doc.NomCompletFichier = ""
                         doc.NomCompletTemporaireFichier = "_tmp"
+                        doc.NomDossierTemporaireFichier = Guid.NewGuid.ToString
                         doc.Modifier = False
                         doc.Annuler = False
                         doc.Retablir = False
@@ -122,6 +124,7 @@ Public Class Recuperer_fichier_non_enregistrer
                         doc.NomFichier = DirectCast(items, ListViewItem).Text & "*"
                         doc.NomCompletFichier = ""
                         doc.NomCompletTemporaireFichier = "_tmp"
+                        doc.NomDossierTemporaireFichier = Guid.NewGuid.ToString
                         doc.Modifier = False
                         doc.Annuler = False
                         doc.Retablir = False
@@ -139,6 +142,7 @@ Public Class Recuperer_fichier_non_enregistrer
                         doc.NomFichier = DirectCast(items, ListViewItem).Text & "*"
                         doc.NomCompletFichier = ""
                         doc.NomCompletTemporaireFichier = "_tmp"
+                        doc.NomDossierTemporaireFichier = Guid.NewGuid.ToString
                         doc.Modifier = False
                         doc.Annuler = False
                         doc.Retablir = False
@@ -156,6 +160,7 @@ Public Class Recuperer_fichier_non_enregistrer
                         doc.NomFichier = DirectCast(items, ListViewItem).Text & "*"
                         doc.NomCompletFichier = ""
                         doc.NomCompletTemporaireFichier = "_tmp"
+                        doc.NomDossierTemporaireFichier = Guid.NewGuid.ToString
                         doc.Modifier = False
                         doc.Annuler = False
                         doc.Retablir = False
@@ -173,6 +178,7 @@ Public Class Recuperer_fichier_non_enregistrer
                         doc.NomFichier = DirectCast(items, ListViewItem).Text & "*"
                         doc.NomCompletFichier = ""
                         doc.NomCompletTemporaireFichier = "_tmp"
+                        doc.NomDossierTemporaireFichier = Guid.NewGuid.ToString
                         doc.Modifier = False
                         doc.Annuler = False
                         doc.Retablir = False

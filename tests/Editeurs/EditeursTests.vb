@@ -208,24 +208,63 @@ Namespace Editeurs
             Assert.DoesNotContain(Fenetre.MdiChildren, Function(f) f.Text.StartsWith("oui.txt") OrElse f.Text.StartsWith("non.txt"))
         End Sub
 
-        <Fact>
-        Public Sub Le_travail_non_enregistre_revient_dans_l_editeur_de_son_extension()
-            Dim Sauvegardes As String = Path.Combine(Dossier, "edit")
-            Directory.CreateDirectory(Sauvegardes)
-            File.WriteAllText(Path.Combine(Sauvegardes, "page.phpANU0"), "ancien")
-            File.WriteAllText(Path.Combine(Sauvegardes, "page.phpANU1"), "<?php echo 1; ?>")
+        ''' <summary>A folder of backups as an abrupt end leaves it under temp\edit: names, each followed by its text.</summary>
+        Private Function Sauvegardes(ParamArray Fichiers() As String) As String
+            Dim Sous_Dossier As String = Path.Combine(Dossier, "edit", Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Sous_Dossier)
+            For i As Integer = 0 To Fichiers.Length - 1 Step 2
+                File.WriteAllText(Path.Combine(Sous_Dossier, Fichiers(i)), Fichiers(i + 1))
+            Next
+            Return Sous_Dossier
+        End Function
+
+        ''' <summary>The recovery dialog of the start lists the entries (a name, then its backup folder), all ticked; Terminer is pressed.</summary>
+        Private Sub Recuperer(ParamArray Entrees() As String)
             Dim Recuperation As Recuperer_fichier_non_enregistrer = Global.WebzDitor.My.MyProject.Forms.Recuperer_fichier_non_enregistrer
             Try
-                Recuperation.ListView1.Items.Add(New ListViewItem("page.php") With {.Tag = Sauvegardes, .Checked = True})
+                For i As Integer = 0 To Entrees.Length - 1 Step 2
+                    Recuperation.ListView1.Items.Add(New ListViewItem(Entrees(i)) With {.Tag = Entrees(i + 1), .Checked = True})
+                Next
                 Quand(Of Recuperer_fichier_non_enregistrer)(Sub(f) f.Cancel_Button.PerformClick())
                 Recuperation.ShowDialog()
             Finally
                 ' The list stays in the dialog, which the next start would offer again.
                 Global.WebzDitor.My.MyProject.Forms.Recuperer_fichier_non_enregistrer = Nothing
             End Try
+        End Sub
+
+        <Fact>
+        Public Sub Le_travail_non_enregistre_de_deux_documents_revient_dans_l_editeur_de_chaque_extension()
+            Recuperer("page.php", Sauvegardes("page.phpANU0", "ancien", "page.phpANU1", "<?php echo 1; ?>"), "notes.txt", Sauvegardes("notes.txtANU0", "notes"))
+
             Dim Document As Form = Fenetre.MdiChildren.Single(Function(f) TypeOf f Is doc_Editeur_PHP)
             Assert.Equal("<?php echo 1; ?>", Texte(Document))
             Assert.Equal("page.php*", Document.Text)
+            Assert.Equal("notes", Texte(Fenetre.MdiChildren.Single(Function(f) TypeOf f Is doc_Editeur_Texte)))
+        End Sub
+
+        <Fact>
+        Public Sub La_recuperation_prend_la_derniere_sauvegarde_d_annulation_et_passe_celles_de_retablir()
+            Recuperer("notes.txt", Sauvegardes("notes.txtANU0", "a", "notes.txtANU1", "ab", "notes.txtRET0", "abc"))
+
+            Assert.Equal("ab", Texte(Fenetre.MdiChildren.Single(Function(f) TypeOf f Is doc_Editeur_Texte)))
+        End Sub
+
+        <Fact>
+        Public Sub Fermer_un_document_recupere_laisse_l_annulation_des_autres_documents()
+            Dim Autre As Form = Ouvrir(Fichier("a.xml", ""))
+            Taper(Autre, "ab")
+            Recuperer("notes.txt", Sauvegardes("notes.txtANU0", "notes"))
+            Dim Recupere As Form = Fenetre.MdiChildren.Single(Function(f) TypeOf f Is doc_Editeur_Texte)
+            Taper(Recupere, "x")
+            Quand_Message(DialogResult.No)
+
+            Recupere.Close()
+            Autre.Activate()
+            Application.DoEvents()
+            Fenetre.AnnulerToolStripMenuItem.PerformClick()
+
+            Assert.Equal("a", Texte(Autre))
         End Sub
 
     End Class
