@@ -103,4 +103,14 @@ Partial Public Class HTML_PHP_Intellisense
         CTRL.AutoListAdd("<var>", "var></var>", " ", 2)
     End Sub
 
+    ''' <summary>
+    ''' Fills CTRL's list as Creer_Intellisense_Balise does, with the attribute names that
+    ''' Nom_Attribut_Existant gives for the tag name balise; each entry inserts its name.
+    ''' </summary>
+    Public Shared Sub Creer_Intellisense_Attribut(ByVal CTRL As Object, ByVal balise As String)
+        For Each Attribut As String In Nom_Attribut_Existant(balise)
+            CTRL.AutoListAdd(Attribut, Attribut, " ", 2)
+        Next
+    End Sub
+
 End Class

@@ -4,13 +4,16 @@ Imports CyvoLio.Syntax
 ''' <summary>
 ''' What the page editors (HTML, PHP, JSP) add to doc_Editeur_Code: while active, the Inspector on
 ''' Form1 shows the attributes of the tag at the caret and writes them back; "&lt;" opens the tag
-''' list; smart indentation. Each page editor gives its IntellisenseIn and Tabulation options.
+''' list, a space in a tag the list of its attributes; smart indentation. Each page editor gives
+''' its IntellisenseIn, IntellisenseOut and Tabulation options.
 ''' </summary>
 Public MustInherit Class doc_Editeur_Balise
     Inherits doc_Editeur_Code
 
     ''' <summary>The editor's X_IntellisenseIn option: whether "&lt;" opens the tag list.</summary>
     Protected MustOverride Function Intellisense() As Boolean
+    ''' <summary>The editor's X_IntellisenseOut option: whether a space in a tag lists its attributes.</summary>
+    Protected MustOverride Function Intellisense_Attribut() As Boolean
     ''' <summary>The editor's X_Tabulation option, the width of one indentation step.</summary>
     Protected MustOverride Function Taille_Tabulation() As String
 
@@ -58,13 +61,21 @@ Public MustInherit Class doc_Editeur_Balise
             If e.KeyChar = "<" AndAlso FinishLoad = True Then
                 If Me.CodeEditorControl1.AutoListVisible = False Then
                     If Intellisense() = True Then
-                        Me.CodeEditorControl1.AutoListBeginLoad()
-                        Me.CodeEditorControl1.AutoListClear()
-                        HTML_PHP_Intellisense.Creer_Intellisense_Balise(Me.CodeEditorControl1)
-                        Me.CodeEditorControl1.AutoListAutoSelect = True
-                        Me.CodeEditorControl1.AutoListEndLoad()
-                        Me.CodeEditorControl1.AutoListPosition = New TextPoint(CodeEditorControl1.Caret.Position.X + 1, CodeEditorControl1.Caret.Position.Y)
-                        Me.CodeEditorControl1.AutoListVisible = True
+                        Ouvrir_Liste(Sub() HTML_PHP_Intellisense.Creer_Intellisense_Balise(Me.CodeEditorControl1))
+                    End If
+                End If
+            End If
+            ' A space after the last "<", with no ">" since and outside quotes, is in a tag: the
+            ' list of that tag's attributes opens, unless the editor's IntellisenseOut option is
+            ' off or the tag is unknown (a closing tag, "<?php"...). Each entry inserts its
+            ' attribute after the space being typed.
+            If e.KeyChar = " " AndAlso FinishLoad = True AndAlso Intellisense_Attribut() = True Then
+                Dim Avant As String = Me.CodeEditorControl1.Document.Text.Substring(0, Me.CodeEditorControl1.Selection.SelStart)
+                If InStrRev(Avant, "<") > InStrRev(Avant, ">") Then
+                    Dim Balise As String = Mid(Avant, InStrRev(Avant, "<"))
+                    Dim Nom_Balise As String = HTML_PHP_Lecture.Identifier_Balise(Balise)
+                    If Nom_Balise <> Nothing AndAlso HTML_PHP_Lecture.Determiner_Si_On_Est_Dans_Une_Citation(Balise, Balise.Length, False) = False Then
+                        Ouvrir_Liste(Sub() HTML_PHP_Intellisense.Creer_Intellisense_Attribut(Me.CodeEditorControl1, Nom_Balise))
                     End If
                 End If
             End If
@@ -72,6 +83,18 @@ Public MustInherit Class doc_Editeur_Balise
             Deboguer.Err = ex
             Deboguer.ShowDialog()
         End Try
+    End Sub
+    ''' <summary>
+    ''' Fills the completion list through Remplir and opens it after the character being typed.
+    ''' </summary>
+    Private Sub Ouvrir_Liste(ByVal Remplir As Action)
+        Me.CodeEditorControl1.AutoListBeginLoad()
+        Me.CodeEditorControl1.AutoListClear()
+        Remplir()
+        Me.CodeEditorControl1.AutoListAutoSelect = True
+        Me.CodeEditorControl1.AutoListEndLoad()
+        Me.CodeEditorControl1.AutoListPosition = New TextPoint(CodeEditorControl1.Caret.Position.X + 1, CodeEditorControl1.Caret.Position.Y)
+        Me.CodeEditorControl1.AutoListVisible = True
     End Sub
     Private Sub CodeEditorControl1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CodeEditorControl1.MouseDown
         Try

@@ -23,6 +23,9 @@ Public Class doc_Editeur_HTML
     Protected Overrides Function Intellisense() As Boolean
         Return Option_WebzDitor.HTML_IntellisenseIn
     End Function
+    Protected Overrides Function Intellisense_Attribut() As Boolean
+        Return Option_WebzDitor.HTML_IntellisenseOut
+    End Function
     Protected Overrides Function Taille_Tabulation() As String
         Return Option_WebzDitor.HTML_Tabulation
     End Function

@@ -21,6 +21,9 @@ Public Class doc_Editeur_JSP
     Protected Overrides Function Intellisense() As Boolean
         Return Option_WebzDitor.JSP_IntellisenseIn
     End Function
+    Protected Overrides Function Intellisense_Attribut() As Boolean
+        Return Option_WebzDitor.JSP_IntellisenseOut
+    End Function
     Protected Overrides Function Taille_Tabulation() As String
         Return Option_WebzDitor.JSP_Tabulation
     End Function

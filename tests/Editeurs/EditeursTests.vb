@@ -180,6 +180,21 @@ Namespace Editeurs
         End Sub
 
         <Fact>
+        Public Sub Une_espace_dans_une_balise_ouvre_la_liste_de_ses_attributs_et_le_choix_ecrit_l_attribut()
+            Variables.Option_WebzDitor.HTML_IntellisenseIn = False
+            Variables.Option_WebzDitor.HTML_IntellisenseOut = True
+            Dim Document As Form = Ouvrir(Fichier("a.html", ""))
+            Taper(Document, "<img ")
+            Assert.True(Editeur(Document).AutoListVisible)
+            Taper(Document, "sr")
+            Touche(Document, Keys.Enter)
+            Assert.Equal("<img src", Texte(Document))
+            Variables.Option_WebzDitor.HTML_IntellisenseOut = False
+            Taper(Document, " ")
+            Assert.False(Editeur(Document).AutoListVisible)
+        End Sub
+
+        <Fact>
         Public Sub Enregistrer_ecrit_le_fichier_et_retire_la_marque_de_modification()
             Dim Chemin As String = Fichier("a.html", "<p></p>")
             Dim Document As Form = Ouvrir(Chemin)
