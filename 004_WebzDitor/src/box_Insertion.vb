@@ -305,6 +305,11 @@ Public Class box_Insertion
 
                 Exit Sub
             End If
+            ' JavaScript entries have no Name: an entry (a node in a group) writes its Text into
+            ' the JavaScript editor; a group writes nothing.
+            If TypeOf Form1.ActiveMdiChild Is doc_Editeur_JavaScript AndAlso ToolBox1.SelectedNode.Parent IsNot Nothing Then
+                CType(Form1.ActiveMdiChild, doc_Editeur_JavaScript).Ecrire(ToolBox1.SelectedNode.Text)
+            End If
 
         Catch ex As Exception
             ' Any failure from an entry or its dialog ends up here, so one failing entry never

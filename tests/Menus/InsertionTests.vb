@@ -70,6 +70,19 @@ Namespace Menus
         End Sub
 
         <Fact>
+        Public Sub Un_double_clic_sur_une_entree_JavaScript_ecrit_son_texte_dans_le_script()
+            Dim Document As doc_Editeur_JavaScript = Ouvrir(Fichier("a.js", ""))
+            Dim Outils As TreeView = Fenetre.Insertions.ToolBox1
+            Dim Maths As TreeNode = Outils.Nodes("Maths")
+            For Each Noeud As TreeNode In {Maths, Maths.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Math.PI")}
+                Outils.SelectedNode = Noeud
+                GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Outils, {New TreeNodeMouseClickEventArgs(Noeud, MouseButtons.Left, 2, 0, 0)})
+            Next
+
+            Assert.Equal("Math.PI", Document.CodeEditorControl1.Document.Text)
+        End Sub
+
+        <Fact>
         Public Sub Un_texte_copie_entre_dans_le_presse_papier_et_s_insere_dans_la_page()
             Dim Copie As String = "copie " & Guid.NewGuid().ToString("N")
             Dim Source As doc_Editeur_CSS = Ouvrir(Fichier("a.css", Copie))
