@@ -1004,6 +1004,8 @@ Public Class Class_Option
     Public Shared Function Ouverture_Fenetre()
         Try
             If My.Computer.FileSystem.FileExists("" & Application.StartupPath & "\config\window.xml") = True Then
+                ' The saved position holds: the window is no longer centred when it is shown.
+                Form1.StartPosition = System.Windows.Forms.FormStartPosition.Manual
                 Dim _Fenetre_reader As XmlTextReader = New XmlTextReader("" & Application.StartupPath & "\config\window.xml")
 
                 While _Fenetre_reader.Read()

@@ -331,7 +331,8 @@ Public Class box_Validation
     ''' The path on this machine that an address names: relative to the document's folder (with
     ''' "/" first, to the current site's folder), without its "?query" and "#anchor"; the path of
     ''' a file: address. Nothing for an anchor in the page, an address with another scheme
-    ''' (http:, mailto:, javascript:...) and a value written by PHP or JSP code.
+    ''' (http:, mailto:, javascript:...), a value written by PHP or JSP code, and a relative address
+    ''' in a page never saved (no folder), which has no local files.
     ''' </summary>
     Private Shared Function Chemin_Local(ByVal Dossier As String, ByVal Valeur As String) As String
         Dim Adresse As String = Valeur.Trim
@@ -347,6 +348,7 @@ Public Class box_Validation
             If Variables.Site_Actuel.Dossier <> "" Then Dossier = Variables.Site_Actuel.Dossier
             Adresse = Adresse.TrimStart("/"c)
         End If
+        If Dossier = "" Then Return Nothing
         Return Path.Combine(Dossier, Adresse)
     End Function
 

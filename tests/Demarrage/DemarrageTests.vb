@@ -111,6 +111,7 @@ Namespace Demarrage
             Ouvrir(Css)
             Fenetre.WindowState = FormWindowState.Normal
             Fenetre.Size = New Drawing.Size(1000, 700)
+            Fenetre.Location = New Drawing.Point(20, 20)
             Fenetre.Explorateur_de_Fichiers.DockState = DockState.DockBottom
             Variables.Option_WebzDitor.StartPage = False
             Variables.Option_WebzDitor.CSS_PoliceSize = "14"
@@ -123,6 +124,7 @@ Namespace Demarrage
             Assert.Equal("14", Variables.Option_WebzDitor.CSS_PoliceSize)
             Assert.Empty(Lance.MdiChildren)
             Assert.Equal(New Drawing.Size(1000, 700), Lance.Size)
+            Assert.Equal(New Drawing.Point(20, 20), Lance.Location)
             Assert.Equal(DockState.DockBottom, Lance.Explorateur_de_Fichiers.DockState)
             Assert.Contains("a.css|" & Css, Lance.RécentToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Select(Function(r) r.Text & "|" & r.ToolTipText))
         End Sub

@@ -169,6 +169,22 @@ Namespace Panneaux
             Assert.Equal({"perdue.html#haut|6|Lien mort"}, Lignes(Fenetre.Liste_Erreurs.ListView3))
         End Sub
 
+        <Fact>
+        Public Sub Une_page_jamais_enregistree_n_a_pas_de_fichier_local()
+            ' A file of the program's working folder, which a relative address must not reach.
+            Dim Present As String = Path.GetFileName(Directory.GetFiles(Environment.CurrentDirectory)(0))
+            Quand(Of Nouveau_Document)(Sub(f) f.Button1.PerformClick())
+            Fenetre.DocumentToolStripMenuItem.PerformClick()
+            Dim Doc As doc_Editeur_HTML = CType(Fenetre.ActiveMdiChild, doc_Editeur_HTML)
+            Doc.CodeEditorControl1.Document.Text = "<img src=""" & Present & """><a href=""perdue.html"">mort</a>"
+
+            Fenetre.ListerLesFichiersToolStripMenuItem.PerformClick()
+            Fenetre.VérifierLesLiensToolStripMenuItem.PerformClick()
+
+            Assert.Equal(1, Fenetre.Liste_Erreurs.ListView2.Items.Count)
+            Assert.DoesNotContain(Lignes(Fenetre.Liste_Erreurs.ListView3), Function(l) l.Contains("perdue.html"))
+        End Sub
+
     End Class
 
 End Namespace
