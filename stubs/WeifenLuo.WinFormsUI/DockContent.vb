@@ -167,6 +167,16 @@ Namespace WeifenLuo.WinFormsUI
             OnActivated(EventArgs.Empty)
         End Sub
 
+        ''' <summary>A document raises Activated once each time it becomes the active one, whether
+        ''' Mono raises it, the DockPanel (Activer) or both.</summary>
+        Protected Overrides Sub OnActivated(ByVal e As EventArgs)
+            If IsMdiChild AndAlso m_DockPanel IsNot Nothing Then
+                If m_DockPanel.DocumentActive Is Me Then Return
+                m_DockPanel.DocumentActive = Me
+            End If
+            MyBase.OnActivated(e)
+        End Sub
+
         Friend Sub CacherForme()
             MyBase.Hide()
         End Sub

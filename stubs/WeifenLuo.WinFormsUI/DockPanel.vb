@@ -17,6 +17,8 @@ Namespace WeifenLuo.WinFormsUI
         Private m_Gauche, m_Droite, m_Haut, m_Bas As HoteVolet
         Private m_Flottante As FenetreFlottante
         Private m_Forme As Form
+        ''' <summary>The document whose Activated was raised last (Nothing once none is shown).</summary>
+        Friend DocumentActive As DockContent
 
         Public Sub New()
             m_Barre = New BarreOnglets(m_Documents)
@@ -81,12 +83,20 @@ Namespace WeifenLuo.WinFormsUI
             End If
         End Sub
 
+        ''' <summary>Selects the tab of the active MDI child and raises its Activated, once for each
+        ''' change of the active document (DockContent.OnActivated drops the repeats). Mono raises it
+        ''' itself only while the form's ActiveControl is not yet that child, seldom the case on a tab
+        ''' click once a window manager has given the main window the focus; closing or hiding the
+        ''' active document raises neither it nor MdiChildActivate: Placer, Masquer and Retirer call
+        ''' this then.</summary>
         Private Sub Forme_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs)
             m_Barre.Actif = TryCast(m_Forme.ActiveMdiChild, DockContent)
             m_Barre.Invalidate()
-            ' Mono raises Activated on an MDI child only while its main window has the focus, which
-            ' no window manager gives it under Xvfb: the document is activated all the same.
-            If m_Barre.Actif IsNot Nothing AndAlso Form.ActiveForm IsNot m_Forme Then m_Barre.Actif.Activer()
+            If m_Barre.Actif Is Nothing Then
+                DocumentActive = Nothing
+            Else
+                m_Barre.Actif.Activer()
+            End If
         End Sub
 
         Friend Sub Inscrire(ByVal c As DockContent)
@@ -122,6 +132,7 @@ Namespace WeifenLuo.WinFormsUI
                     c.MdiParent = Nothing
                     m_Documents.Remove(c)
                     Visible = m_Documents.Count > 0
+                    Forme_MdiChildActivate(Me, EventArgs.Empty)
                 End If
                 Dim h As HoteVolet = HotePour(etat)
                 If c.Hote IsNot h Then
@@ -160,11 +171,11 @@ Namespace WeifenLuo.WinFormsUI
         ''' <summary>Takes the content off the screen; it stays in Contents.</summary>
         Friend Sub Masquer(ByVal c As DockContent)
             If c.Hote IsNot Nothing Then c.Hote.Retirer(c) : c.Hote = Nothing
+            c.CacherForme()
             If m_Documents.Remove(c) Then
                 Visible = m_Documents.Count > 0
-                m_Barre.Invalidate()
+                Forme_MdiChildActivate(Me, EventArgs.Empty)
             End If
-            c.CacherForme()
         End Sub
 
         ''' <summary>Forgets a closed content.</summary>
@@ -173,7 +184,7 @@ Namespace WeifenLuo.WinFormsUI
             m_Contenus.Remove(c)
             If m_Documents.Remove(c) Then
                 Visible = m_Documents.Count > 0
-                m_Barre.Invalidate()
+                Forme_MdiChildActivate(Me, EventArgs.Empty)
             End If
         End Sub
 
