@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Runtime.InteropServices
 Imports System.Windows.Forms
 Imports WebzDitor
 Imports Xunit
@@ -58,6 +59,62 @@ Namespace Panneaux
             Fenetre.CSSs.ToolStripButton1.PerformClick()
             Attendre(Function() Groupe(0) = "p,em")
             Assert.Equal("p,em", Groupe(0))
+        End Sub
+
+        <DllImport("libX11")>
+        Private Shared Function XOpenDisplay(ByVal Nom As IntPtr) As IntPtr
+        End Function
+        <DllImport("libX11")>
+        Private Shared Function XDefaultRootWindow(ByVal Affichage As IntPtr) As IntPtr
+        End Function
+        <DllImport("libX11")>
+        Private Shared Function XInternAtom(ByVal Affichage As IntPtr, ByVal Nom As String, ByVal Existant As Boolean) As IntPtr
+        End Function
+        <DllImport("libX11")>
+        Private Shared Function XChangeProperty(ByVal Affichage As IntPtr, ByVal Fenetre As IntPtr, ByVal Propriete As IntPtr, ByVal Type As IntPtr, ByVal Format As Integer, ByVal Mode As Integer, ByVal Donnees As IntPtr(), ByVal Nombre As Integer) As Integer
+        End Function
+        <DllImport("libX11")>
+        Private Shared Function XCloseDisplay(ByVal Affichage As IntPtr) As Integer
+        End Function
+
+        ''' <summary>
+        ''' Makes the main window the active one, as a window manager does: it names it in the root
+        ''' window's _NET_ACTIVE_WINDOW (type WINDOW), which Mono follows. Xvfb alone leaves none active.
+        ''' </summary>
+        Private Sub Activer_Comme_Un_Gestionnaire_De_Fenetres()
+            Dim Affichage As IntPtr = XOpenDisplay(IntPtr.Zero)
+            XChangeProperty(Affichage, XDefaultRootWindow(Affichage), XInternAtom(Affichage, "_NET_ACTIVE_WINDOW", False), New IntPtr(33), 32, 0, {Fenetre.Handle}, 1)
+            XCloseDisplay(Affichage)
+            Attendre(Function() Form.ActiveForm Is Fenetre)
+            Assert.Same(Fenetre, Form.ActiveForm)
+        End Sub
+
+        <Fact>
+        Public Sub Le_document_choisi_par_son_onglet_ou_laisse_par_la_fermeture_d_un_autre_mene_les_panneaux_et_les_menus()
+            Activer_Comme_Un_Gestionnaire_De_Fenetres()
+            Dim A As doc_Editeur_CSS = CType(Ouvrir(Fichier("a.css", "p { color: red; }")), doc_Editeur_CSS)
+            Dim B As doc_Editeur_HTML = CType(Ouvrir(Fichier("b.html", "<p>Bonjour</p>")), doc_Editeur_HTML)
+            Assert.False(Fenetre.CSSs.Enabled)
+            Dim Activations_A As Integer = 0, Activations_B As Integer = 0
+            AddHandler A.Activated, Sub() Activations_A += 1
+            AddHandler B.Activated, Sub() Activations_B += 1
+
+            ' The sheet's tab: the CSS panel shows its rules, the page's menus go.
+            A.Activate()
+            Attendre(Function() Groupe(0) = "p")
+            Assert.Equal(1, Activations_A)
+            Assert.True(Fenetre.CSSs.Enabled)
+            Assert.Equal("p", Groupe(0))
+            Assert.False(Fenetre.PageToolStripMenuItem.Visible)
+
+            ' Closing the sheet leaves the page active: its menus come back, the CSS panel empties.
+            A.Close()
+            Attendre(Function() Activations_B > 0)
+            Assert.Equal(1, Activations_B)
+            Assert.Same(B, Fenetre.ActiveMdiChild)
+            Assert.False(Fenetre.CSSs.Enabled)
+            Assert.Equal("", Groupe(0))
+            Assert.True(Fenetre.PageToolStripMenuItem.Visible)
         End Sub
 
         ''' <summary>The next add-rule dialog gets this tag, name and kind, then OK.</summary>
