@@ -230,7 +230,11 @@ Namespace Panneaux
         Public Sub Une_page_jamais_enregistree_n_a_pas_de_fichier_local()
             ' A file of the program's working folder, which a relative address must not reach.
             Dim Present As String = Path.GetFileName(Directory.GetFiles(Environment.CurrentDirectory)(0))
-            Quand(Of Nouveau_Document)(Sub(f) f.Button1.PerformClick())
+            Quand(Of Nouveau_Document)(Sub(f)
+                                           ' A page (HTML), the dialog's first kind.
+                                           GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Label1, {EventArgs.Empty})
+                                           f.Button1.PerformClick()
+                                       End Sub)
             Fenetre.DocumentToolStripMenuItem.PerformClick()
             Dim Doc As doc_Editeur_HTML = CType(Fenetre.ActiveMdiChild, doc_Editeur_HTML)
             Doc.CodeEditorControl1.Document.Text = "<img src=""" & Present & """><a href=""perdue.html"">mort</a>"
