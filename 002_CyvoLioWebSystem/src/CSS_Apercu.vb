@@ -97,6 +97,7 @@ Public Class CSS_Apercu
         Result = Enrobant & HTML & Envelopant
 
         ' Any existing file is overwritten, not appended to.
+        If My.Computer.FileSystem.FileExists(FileName) Then My.Computer.FileSystem.GetFileInfo(FileName).Attributes = IO.FileAttributes.Normal
         My.Computer.FileSystem.WriteAllText(FileName, Result, False)
         ' Sets Hidden as the only attribute. The function always returns Nothing.
         My.Computer.FileSystem.GetFileInfo(FileName).Attributes = IO.FileAttributes.Hidden
