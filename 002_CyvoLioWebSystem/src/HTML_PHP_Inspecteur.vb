@@ -18,7 +18,7 @@ Public Class HTML_PHP_Inspecteur
     End Function
 
     Public Shared Function accesscharset(ByVal PropertyGrid1 As CyvoLio.PropertyGrids.PropertyGrids.PropertyGrids) As Object
-        PropertyGrid1.Item.Add("access-charset", "", False, "Général", "", True)
+        PropertyGrid1.Item.Add("accept-charset", "", False, "Général", "", True)
         Return Nothing
     End Function
 
