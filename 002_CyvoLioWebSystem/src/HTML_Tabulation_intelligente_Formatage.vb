@@ -57,9 +57,9 @@ Public Class HTML_Tabulation_intelligente_Formatage
                 'On vas regarder si la balise existe sur la ligne (Ex : bouquet <abbre></abbre></div>
 
                 For Boucle_Principal_Detection_Code_Sur_Ligne = 0 To Ligne_Analyse.Length - 1
-                    ' Every offset of the line is scanned. A closing container tag anywhere,
-                    ' as in "<div>text</div>", means the line closes what it opens, so the
-                    ' depth stays the same.
+                    ' Every offset of the line is scanned. A closing tag anywhere for the
+                    ' tag the line starts with, as in "<div>text</div>", means the line
+                    ' closes what it opens, so the depth stays the same.
                     If Ligne_Analyse.Substring(Boucle_Principal_Detection_Code_Sur_Ligne).StartsWith("</body") = True OrElse _
                         Ligne_Analyse.Substring(Boucle_Principal_Detection_Code_Sur_Ligne).StartsWith("</html") = True OrElse _
                         Ligne_Analyse.Substring(Boucle_Principal_Detection_Code_Sur_Ligne).StartsWith("</head") = True OrElse _
@@ -75,7 +75,7 @@ Public Class HTML_Tabulation_intelligente_Formatage
                         Ligne_Analyse.Substring(Boucle_Principal_Detection_Code_Sur_Ligne).StartsWith("</script") = True OrElse _
                         Ligne_Analyse.Substring(Boucle_Principal_Detection_Code_Sur_Ligne).StartsWith("</ol") = True Then
                         'Si entre la balise de fermeture
-                        Saut_De_Ligne = True
+                        If Ligne_Analyse.StartsWith("<" + Ligne_Analyse.Substring(Boucle_Principal_Detection_Code_Sur_Ligne + 2, 2)) Then Saut_De_Ligne = True
                     End If
                 Next
 
