@@ -46,9 +46,9 @@ Public Class Class_Fichier
                         ' the added slots hold Nothing.
                         If Chm_Sup.Length > i Then Array.Resize(Chm_Sup, Chm_Sup.Length + 1)
 
-                        ' Keeps each segment that differs at the same position.
+                        ' Keeps every segment from the first one that differs at the same position.
                         ' "C:\Site\index.html" against "C:\Site\img\a.png" gives "\img\a.png".
-                        If Chm(i) <> Chm_Sup(i) Then
+                        If Chm(i) <> Chm_Sup(i) OrElse Resulat <> Nothing Then
                             Resulat += "\" + Chm(i)
                         Else
                             Resulat += ""
