@@ -26,6 +26,7 @@ Partial Public Class Class_Language
             ' language file is not resolved, and the reader does not open other files or URLs
             ' while it parses.
             reader.XmlResolver = Nothing
+            Try
 
             ' Walks the file once in document order, acting only on start tags. End tags,
             ' comments, the XML declaration and text between elements pass through without effect.
@@ -766,8 +767,10 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
-            ' Releases the file. It is reached only when the loop finishes without an exception.
+            Finally
+            ' Releases the file, whether the loop finishes normally or leaves with an exception.
             reader.Close()
+            End Try
         End If
         ' Always Nothing, whether or not a file was applied.
         Return Nothing
