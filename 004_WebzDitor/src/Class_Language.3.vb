@@ -17,6 +17,7 @@ Partial Public Class Class_Language
             ' With no resolver the reader fetches no external DTD or entity files that the
             ' language file may name.
             Language.XmlResolver = Nothing
+            Try
 
             ' A malformed file makes Read throw XmlException, which leaves this method. Captions
             ' already set before the bad spot keep their new text.
@@ -39,9 +40,10 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
-            ' Reached only when the loop ends normally, after Read returns False at the end of the
-            ' file.
+            Finally
+            ' Reached when the loop ends normally and also when Read or ReadString throws.
             Language.Close()
+            End Try
         End If
         ' No return type is declared, so this returns Object, and the value is always Nothing.
         ' Callers get no sign of whether the file was found or any caption changed.
@@ -57,6 +59,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -78,7 +81,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -93,6 +98,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -114,7 +120,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -123,6 +131,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -142,7 +151,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -154,6 +165,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -169,7 +181,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -178,6 +192,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -192,7 +207,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -208,6 +225,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -222,7 +240,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -237,6 +257,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -247,7 +268,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -262,6 +285,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -273,7 +297,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -289,6 +315,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -312,7 +339,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -325,6 +354,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -347,7 +377,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -360,6 +392,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language) Then
             Dim Language As New Xml.XmlTextReader(Application.StartupPath & "\" & "language" & "\" & Option_WebzDitor.Language)
             Language.XmlResolver = Nothing
+            Try
 
             While Language.Read()
                 Select Case Language.NodeType
@@ -379,7 +412,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             Language.Close()
+            End Try
         End If
         Return Nothing
     End Function
