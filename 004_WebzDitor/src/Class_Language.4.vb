@@ -23,6 +23,7 @@ Partial Public Class Class_Language
             ' language file names, so parsing needs only the file itself.
             reader.XmlResolver = Nothing
             Dim t As Xml.XmlNodeType
+            Try
             ' The whole file is read to the end on every call, even after the last wanted number.
             ' If a number appears twice, the control keeps the text of the later entry.
             While reader.Read()
@@ -68,10 +69,12 @@ Partial Public Class Class_Language
                     End Select
                 End If
             End While
+            Finally
             ' A malformed file makes Read throw XmlException before this point. Nothing in this
             ' method catches it, so the exception reaches the caller, and captions set before the
             ' error keep their new text.
             reader.Close()
+            End Try
         End If
         ' The function has no declared return type and always returns Nothing, so its result
         ' carries no information. Its work is setting the captions.
