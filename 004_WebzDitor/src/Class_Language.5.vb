@@ -10,7 +10,7 @@ Partial Public Class Class_Language
         ' Option_WebzDitor.Language. Every function below builds the same path and reads the whole
         ' file again on each call.
         If System.IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
-            Dim reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Using reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             Do While (reader.Read())
                 Select Case reader.NodeType
                     Case System.Xml.XmlNodeType.Element
@@ -47,8 +47,8 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
-            ' Close is reached only after Read has returned False at the end of the file.
-            reader.Close()
+            ' The reader is closed whenever the Using block is left.
+            End Using
         End If
         Return Nothing
     End Function
@@ -57,7 +57,7 @@ Partial Public Class Class_Language
     ''' </summary>
     Public Shared Function Recuperer_fichier_non_enregistrer_Langue()
         If System.IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
-            Dim reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Using reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             Do While (reader.Read())
                 Select Case reader.NodeType
                     Case System.Xml.XmlNodeType.Element
@@ -79,7 +79,7 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
-            reader.Close()
+            End Using
         End If
         Return Nothing
     End Function
@@ -89,7 +89,7 @@ Partial Public Class Class_Language
     ''' </summary>
     Public Shared Function Box_CSS_Langue()
         If System.IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
-            Dim reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Using reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             Do While (reader.Read())
                 Select Case reader.NodeType
                     Case System.Xml.XmlNodeType.Element
@@ -134,7 +134,7 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
-            reader.Close()
+            End Using
         End If
         Return Nothing
     End Function
@@ -144,7 +144,7 @@ Partial Public Class Class_Language
     ''' </summary>
     Public Shared Function Box_CSS_Ajouter_Classe_Langue()
         If System.IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
-            Dim reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Using reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             Do While (reader.Read())
                 Select Case reader.NodeType
                     Case System.Xml.XmlNodeType.Element
@@ -174,7 +174,7 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
-            reader.Close()
+            End Using
         End If
         Return Nothing
     End Function
@@ -184,7 +184,7 @@ Partial Public Class Class_Language
     ''' </summary>
     Public Shared Function Box_Explorateur_Fichier_Langue()
         If System.IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
-            Dim reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Using reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             Do While (reader.Read())
                 Select Case reader.NodeType
                     Case System.Xml.XmlNodeType.Element
@@ -256,7 +256,7 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
-            reader.Close()
+            End Using
         End If
         Return Nothing
     End Function
@@ -266,7 +266,7 @@ Partial Public Class Class_Language
     ''' </summary>
     Public Shared Function Box_Insertion_Langue()
         If System.IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
-            Dim reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Using reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             Do While (reader.Read())
                 Select Case reader.NodeType
                     Case System.Xml.XmlNodeType.Element
@@ -289,7 +289,7 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
-            reader.Close()
+            End Using
         End If
         Return Nothing
     End Function
@@ -299,7 +299,7 @@ Partial Public Class Class_Language
     ''' </summary>
     Public Shared Function Box_Inspecteur_Langue()
         If System.IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
-            Dim reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Using reader As New System.Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             Do While (reader.Read())
                 Select Case reader.NodeType
                     Case System.Xml.XmlNodeType.Element
@@ -329,7 +329,7 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
-            reader.Close()
+            End Using
         End If
         Return Nothing
     End Function
