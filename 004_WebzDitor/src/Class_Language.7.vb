@@ -232,7 +232,7 @@ Partial Public Class Class_Language
                             Case "L"
                                 If Xml.GetAttribute("n") = "858" Then
                                     Fenetre.TabText = Xml.ReadString
-                                    Fenetre.Text = Form1.Insertions.TabText
+                                    Fenetre.Text = Fenetre.TabText
                                 ElseIf Xml.GetAttribute("n") = "859" Then
                                     Fenetre.GroupBox1.Text = Xml.ReadString
                                 ElseIf Xml.GetAttribute("n") = "860" Then
@@ -320,7 +320,7 @@ Partial Public Class Class_Language
                                 ElseIf Xml.GetAttribute("n") = "617" Then
                                     Nouveau_Document.Label3.Text = "   " & Xml.ReadString
                                 ElseIf Xml.GetAttribute("n") = "618" Then
-                                    Nouveau_Document.Label5.Text = "   " & Xml.ReadString
+                                    Nouveau_Document.Label4.Text = "   " & Xml.ReadString
                                 ElseIf Xml.GetAttribute("n") = "619" Then
                                     Nouveau_Document.Label5.Text = "   " & Xml.ReadString
                                 ElseIf Xml.GetAttribute("n") = "620" Then
