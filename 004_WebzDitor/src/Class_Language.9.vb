@@ -26,6 +26,7 @@ Partial Public Class Class_Language
             ' Each call walks the whole file from the start. If the file is malformed, Read raises
             ' XmlException to the caller, and captions already assigned before that point stay in
             ' place.
+            Try
             While XM.Read
 
                 Select Case XM.NodeType
@@ -64,9 +65,11 @@ Partial Public Class Class_Language
 
             End While
 
+            Finally
             ' The reader holds the language file open until this point, so the file stays open for
             ' the whole pass.
             XM.Close()
+            End Try
 
         End If
 
@@ -351,6 +354,7 @@ Partial Public Class Class_Language
             XM = New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             XM.XmlResolver = Nothing
 
+            Try
             While XM.Read
 
                 Select Case XM.NodeType
@@ -441,7 +445,9 @@ Partial Public Class Class_Language
 
             End While
 
+            Finally
             XM.Close()
+            End Try
 
         End If
 
