@@ -9,7 +9,7 @@ Partial Public Class Class_Language
             ' A missing file loads nothing and shows no error, so the captions keep their earlier
             ' values.
             If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
-                Dim reader As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+                Using reader As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
 
                 While reader.Read()
                     Select Case reader.NodeType
@@ -38,6 +38,7 @@ Partial Public Class Class_Language
                     End Select
                 End While
                 reader.Close()
+                End Using
             End If
         Catch ex As Exception
             ' Read and XML errors go to the debug dialog instead of the caller.
