@@ -11,6 +11,7 @@ Public Class Class_Option
             If My.Computer.FileSystem.FileExists("" & Application.StartupPath & "\config\options.xml") = True Then
                 Dim _Option_reader As XmlTextReader = New XmlTextReader("" & Application.StartupPath & "\config\options.xml")
 
+                Try
                 While _Option_reader.Read()
 
                     ' Only element nodes are examined; the declaration, whitespace and text nodes
@@ -183,7 +184,9 @@ Public Class Class_Option
 
                 End While
 
+                Finally
                 _Option_reader.Close()
+                End Try
 
 
             End If
@@ -646,6 +649,7 @@ Public Class Class_Option
             ' The file is read only when it exists. Without it, Site_Actuel is left as it was.
             If My.Computer.FileSystem.FileExists("" & Application.StartupPath & "\config\site.xml") = True Then
                 Dim XmlR_Fichier As XmlTextReader = New XmlTextReader("" & Application.StartupPath & "\config\site.xml")
+                Try
                 While XmlR_Fichier.Read()
                     Select Case XmlR_Fichier.NodeType
                         Case XmlNodeType.Element
@@ -665,7 +669,9 @@ Public Class Class_Option
                             End Select
                     End Select
                 End While
+                Finally
                 XmlR_Fichier.Close()
+                End Try
             End If
 
             Dim _Fichier As String
@@ -928,6 +934,7 @@ Public Class Class_Option
             If My.Computer.FileSystem.FileExists("" & Application.StartupPath & "\config\" & Fichier & "") = True Then
                 Dim _Panel_reader As XmlTextReader = New XmlTextReader("" & Application.StartupPath & "\config\" & Fichier & "")
 
+                Try
                 While _Panel_reader.Read()
 
                     Select Case _Panel_reader.NodeType
@@ -960,8 +967,8 @@ Public Class Class_Option
                                         ' current location, not from the panel.
                                         Paneau.Location = New Point(Form1.Location.X, CInt(_Panel_reader.GetAttribute("value")))
 
-                                    ElseIf _Panel_reader.GetAttribute("property") = "Bounds.Bottom" Then
-                                        ' The saved Bottom goes into _Panel_Y and the saved Top
+                                    ElseIf _Panel_reader.GetAttribute("property") = "Bounds.Left" Then
+                                        ' The saved Left goes into _Panel_Y and the saved Top
                                         ' into _Panel_x. These become the first and second
                                         ' arguments of SetDesktopBounds, in that order.
                                         _Panel_Y = CInt(_Panel_reader.GetAttribute("value"))
@@ -972,7 +979,7 @@ Public Class Class_Option
                                     ElseIf _Panel_reader.GetAttribute("property") = "Bounds.Height" Then
                                         _Panel_height = CInt(_Panel_reader.GetAttribute("value"))
 
-                                    ElseIf _Panel_reader.GetAttribute("property") = "Bounds.Width" Then
+                                    ElseIf _Panel_reader.GetAttribute("property") = "Bounds.Size.Width" Then
                                         _Panel_width = CInt(_Panel_reader.GetAttribute("value"))
 
                                     End If
@@ -983,7 +990,9 @@ Public Class Class_Option
 
                 End While
 
+                Finally
                 _Panel_reader.Close()
+                End Try
 
 
             End If
@@ -1008,6 +1017,7 @@ Public Class Class_Option
                 Form1.StartPosition = System.Windows.Forms.FormStartPosition.Manual
                 Dim _Fenetre_reader As XmlTextReader = New XmlTextReader("" & Application.StartupPath & "\config\window.xml")
 
+                Try
                 While _Fenetre_reader.Read()
 
                     Select Case _Fenetre_reader.NodeType
@@ -1063,7 +1073,9 @@ Public Class Class_Option
 
                 End While
 
+                Finally
                 _Fenetre_reader.Close()
+                End Try
             End If
 
         Catch ex As Exception
