@@ -396,7 +396,7 @@ Public Class Class_ToolBox_Item
         Form1.Insertions.ToolBox1.Nodes("Tableau").Nodes.Add(Noeud)
 
         Noeud = New ToolBox.VSTreeNode()
-        Noeud.Text = "Array.lenght"
+        Noeud.Text = "Array.length"
         Noeud.ImageIndex = 31
         Form1.Insertions.ToolBox1.Nodes("Tableau").Nodes.Add(Noeud)
 
@@ -416,7 +416,7 @@ Public Class Class_ToolBox_Item
         Form1.Insertions.ToolBox1.Nodes("Tableau").Nodes.Add(Noeud)
 
         Noeud = New ToolBox.VSTreeNode()
-        Noeud.Text = "Array.reserve()"
+        Noeud.Text = "Array.reverse()"
         Noeud.ImageIndex = 33
         Form1.Insertions.ToolBox1.Nodes("Tableau").Nodes.Add(Noeud)
 
@@ -426,7 +426,7 @@ Public Class Class_ToolBox_Item
         Form1.Insertions.ToolBox1.Nodes("Tableau").Nodes.Add(Noeud)
 
         Noeud = New ToolBox.VSTreeNode()
-        Noeud.Text = "Array.slise()"
+        Noeud.Text = "Array.slice()"
         Noeud.ImageIndex = 33
         Form1.Insertions.ToolBox1.Nodes("Tableau").Nodes.Add(Noeud)
 
@@ -1009,7 +1009,7 @@ Public Class Class_ToolBox_Item
         Form1.Insertions.ToolBox1.Nodes("Evénement").Nodes.Add(Noeud)
 
         Noeud = New ToolBox.VSTreeNode()
-        Noeud.Text = "Event.MOSEOUT"
+        Noeud.Text = "Event.MOUSEOUT"
         Noeud.ImageIndex = 32
         Form1.Insertions.ToolBox1.Nodes("Evénement").Nodes.Add(Noeud)
 
@@ -1284,7 +1284,7 @@ Public Class Class_ToolBox_Item
         Form1.Insertions.ToolBox1.Nodes("Evénement").Nodes.Add(Noeud)
 
         Noeud = New ToolBox.VSTreeNode()
-        Noeud.Text = "StopPropagation()"
+        Noeud.Text = "stopPropagation()"
         Noeud.ImageIndex = 33
         Form1.Insertions.ToolBox1.Nodes("Evénement").Nodes.Add(Noeud)
 
