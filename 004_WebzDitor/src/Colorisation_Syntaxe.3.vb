@@ -567,7 +567,7 @@ With Document
           ), _
           New XElement(nPg, _
             New XAttribute(nName, "Operators"), _
-            New XAttribute(nStyle, "Javascript Operators"), _
+            New XAttribute(nStyle, "Script Operators"), _
             New XElement(nPtrn, _
               New XAttribute(nTxt, "+") _
             ), _
