@@ -112,7 +112,7 @@ Partial Public Class Colorisation_Syntaxe
                 New_Block = New Xml.Linq.XElement(XName_Block)
                 With New_Block
                     .Add(New Xml.Linq.XAttribute(XName_Language_Name, "text"))
-                    .Add(New Xml.Linq.XAttribute(XName_Block_Style, "text"))
+                    .Add(New Xml.Linq.XAttribute(XName_Block_Style, "Text"))
                     .Add(New Xml.Linq.XAttribute(XName_Block_EscapeChar, ""))
                     .Add(New Xml.Linq.XAttribute(XName_Block_IsMultiline, "true"))
                     New_Section = New Xml.Linq.XElement(XName_Block_Keywords)
@@ -420,7 +420,7 @@ Partial Public Class Colorisation_Syntaxe
                     New_Group = New Xml.Linq.XElement(XName_Block_PatternGroup)
                     With New_Group
                         .Add(New Xml.Linq.XAttribute(XName_Language_Name, "Operators"))
-                        .Add(New Xml.Linq.XAttribute(XName_Block_Style, "Javascript Operators"))
+                        .Add(New Xml.Linq.XAttribute(XName_Block_Style, "Script Operators"))
                         ' "<", ">", "&" and "|" are stored as attribute text, so Save escapes the
                         ' first three as &lt;, &gt; and &amp;.
                         .Add(New Xml.Linq.XElement(XName_Block_Pattern, New Xml.Linq.XAttribute(XName_Block_Pattern_Text, "+")))
