@@ -155,12 +155,12 @@ Partial Public Class Form1
 
     Private Sub RechercherEtRemplacerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RechercherEtRemplacerToolStripMenuItem.Click
         Try
-            ' This item only shows the panel and never hides it. It calls Show() without the
-            ' DockPanel, unlike the toggle in RechercherRemplacerToolStripMenuItem_Click. It also
-            ' leaves that item's check state unchanged, so the check mark can say hidden while the
-            ' panel is visible.
+            ' This item only shows the panel and never hides it. It calls Show(DockPanel), like the
+            ' toggle in RechercherRemplacerToolStripMenuItem_Click. It also checks that item, so
+            ' the check mark stays in step with the panel.
             If Rechercher_Remplacer.Visible = False Then
-                Rechercher_Remplacer.Show()
+                RechercherRemplacerToolStripMenuItem.CheckState = CheckState.Checked
+                Rechercher_Remplacer.Show(DockPanel)
             End If
         Catch ex As Exception
             Deboguer.Err = ex : Deboguer.ShowDialog()

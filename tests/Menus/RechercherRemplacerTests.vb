@@ -19,6 +19,17 @@ Namespace Menus
         End Sub
 
         <Fact>
+        Public Sub Rechercher_et_remplacer_remontre_le_panneau_cache_a_sa_place_et_coche_Affichage()
+            Dim Place As WeifenLuo.WinFormsUI.DockState = Fenetre.Rechercher_Remplacer.DockState
+            Fenetre.RechercherRemplacerToolStripMenuItem.PerformClick()
+
+            Fenetre.RechercherEtRemplacerToolStripMenuItem.PerformClick()
+
+            Assert.Equal(Place, Fenetre.Rechercher_Remplacer.DockState)
+            Assert.True(Fenetre.RechercherRemplacerToolStripMenuItem.Checked)
+        End Sub
+
+        <Fact>
         Public Sub Recherche_suivant_selectionne_chaque_occurrence_sans_tenir_compte_de_la_casse()
             Preparer("a b A c", "a")
 
