@@ -634,29 +634,27 @@ Partial Public Class Form1
                     ' the page is left unchanged. Nothing checks for an existing link, so
                     ' attaching the same stylesheet twice writes two tags.
                     For Each retour2 In HTML_PHP_Lecture.Lire("<head>", "</head>", DirectCast(Me.ActiveMdiChild, doc_Editeur_HTML).CodeEditorControl1.Document.Text)
-                        ' Replace changes every occurrence of retour2 in the whole text, not only
-                        ' the one Lire found, so identical text elsewhere in the page also gets a
-                        ' link tag appended after it. The new tag goes directly after the matched
-                        ' string and ends with a line break. A zero-length string from Lire makes
-                        ' String.Replace throw ArgumentException, which is handled by the Catch
-                        ' below.
-                        DirectCast(Me.ActiveMdiChild, doc_Editeur_HTML).CodeEditorControl1.Document.Text = DirectCast(Me.ActiveMdiChild, doc_Editeur_HTML).CodeEditorControl1.Document.Text.Replace(retour2, retour2 & "<link href=""" & retour & """ rel=""stylesheet"" type=""text/css"" />" & Environment.NewLine)
+                        ' The link goes into the head that Lire read, found as Lire finds it,
+                        ' whatever the case of its tags, so only the head content gets a link tag
+                        ' appended, even when it is empty. The new tag goes directly after the
+                        ' matched content, before the closing tag, and ends with a line break.
+                        DirectCast(Me.ActiveMdiChild, doc_Editeur_HTML).CodeEditorControl1.Document.Text = DirectCast(Me.ActiveMdiChild, doc_Editeur_HTML).CodeEditorControl1.Document.Text.Insert(DirectCast(Me.ActiveMdiChild, doc_Editeur_HTML).CodeEditorControl1.Document.Text.ToLower.IndexOf(("<head>" & retour2 & "</head>").ToLower) + ("<head>" & retour2).Length, "<link href=""" & retour & """ rel=""stylesheet"" type=""text/css"" />" & Environment.NewLine)
                     Next
 
                 ElseIf TypeOf (Me.ActiveMdiChild) Is doc_Editeur_JSP Then
 
-                    ' The rules of the HTML branch apply here too: every occurrence of retour3 is
-                    ' replaced, and the whole text is rewritten on each pass.
+                    ' The rules of the HTML branch apply here too: the link goes before the closing
+                    ' tag of the head holding retour3, and the whole text is rewritten on each pass.
                     For Each retour3 In HTML_PHP_Lecture.Lire("<head>", "</head>", DirectCast(Me.ActiveMdiChild, doc_Editeur_JSP).CodeEditorControl1.Document.Text)
-                        DirectCast(Me.ActiveMdiChild, doc_Editeur_JSP).CodeEditorControl1.Document.Text = DirectCast(Me.ActiveMdiChild, doc_Editeur_JSP).CodeEditorControl1.Document.Text.Replace(retour3, retour3 & "<link href=""" & retour & """ rel=""stylesheet"" type=""text/css"" />" & Environment.NewLine)
+                        DirectCast(Me.ActiveMdiChild, doc_Editeur_JSP).CodeEditorControl1.Document.Text = DirectCast(Me.ActiveMdiChild, doc_Editeur_JSP).CodeEditorControl1.Document.Text.Insert(DirectCast(Me.ActiveMdiChild, doc_Editeur_JSP).CodeEditorControl1.Document.Text.ToLower.IndexOf(("<head>" & retour3 & "</head>").ToLower) + ("<head>" & retour3).Length, "<link href=""" & retour & """ rel=""stylesheet"" type=""text/css"" />" & Environment.NewLine)
                     Next
 
                 ElseIf TypeOf (Me.ActiveMdiChild) Is doc_Editeur_PHP Then
 
-                    ' The rules of the HTML branch apply here too: every occurrence of retour4 is
-                    ' replaced, and the whole text is rewritten on each pass.
+                    ' The rules of the HTML branch apply here too: the link goes before the closing
+                    ' tag of the head holding retour4, and the whole text is rewritten on each pass.
                     For Each retour4 In HTML_PHP_Lecture.Lire("<head>", "</head>", DirectCast(Me.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Document.Text)
-                        DirectCast(Me.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Document.Text = DirectCast(Me.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Document.Text.Replace(retour4, retour4 & "<link href=""" & retour & """ rel=""stylesheet"" type=""text/css"" />" & Environment.NewLine)
+                        DirectCast(Me.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Document.Text = DirectCast(Me.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Document.Text.Insert(DirectCast(Me.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Document.Text.ToLower.IndexOf(("<head>" & retour4 & "</head>").ToLower) + ("<head>" & retour4).Length, "<link href=""" & retour & """ rel=""stylesheet"" type=""text/css"" />" & Environment.NewLine)
                     Next
 
                 End If

@@ -44,17 +44,19 @@ Namespace Menus
             Assert.Equal("<font color=""#FF0080""></font>", Document.CodeEditorControl1.Document.Text)
         End Sub
 
-        <Fact>
-        Public Sub Attacher_une_feuille_de_style_ajoute_son_lien_dans_head()
-            Dim Document As doc_Editeur_HTML = Page("<html><head><title>t</title></head><body></body></html>")
+        ''' <summary>"|" stands for a line break; a head holding only one gets the link there alone, whatever the tags' case.</summary>
+        <Theory>
+        <InlineData("<html><head><title>t</title></head><body></body></html>", "<html><head><title>t</title><link href=""style.css"" rel=""stylesheet"" type=""text/css"" />|</head><body></body></html>")>
+        <InlineData("<HTML><HEAD>|</HEAD><BODY>|</BODY></HTML>", "<HTML><HEAD>|<link href=""style.css"" rel=""stylesheet"" type=""text/css"" />|</HEAD><BODY>|</BODY></HTML>")>
+        Public Sub Attacher_une_feuille_de_style_ajoute_son_lien_dans_head(ByVal Texte As String, ByVal Attendu As String)
+            Dim Document As doc_Editeur_HTML = Page(Texte.Replace("|", Environment.NewLine))
             Dim Feuille As String = Fichier("style.css", "p { }")
             Quand_Dialogue_Fichier(Fenetre.Attacher_CSS_OpenFileDialog, Feuille)
 
             Fenetre.AttacherUneFeuilleDeStyleToolStripMenuItem.PerformClick()
 
             ' The sheet lies beside the page, so the link is relative.
-            Assert.Equal("<html><head><title>t</title><link href=""style.css"" rel=""stylesheet"" type=""text/css"" />" & Environment.NewLine & "</head><body></body></html>",
-                         Document.CodeEditorControl1.Document.Text)
+            Assert.Equal(Attendu.Replace("|", Environment.NewLine), Document.CodeEditorControl1.Document.Text)
         End Sub
 
         <Fact>
