@@ -14,7 +14,7 @@ Namespace My
             If Not System.IO.File.Exists(My.Application.Info.DirectoryPath & "\firststart") Then
                 ' The marker is created before the options window opens, so later starts skip that
                 ' window.
-                IO.File.Create(My.Application.Info.DirectoryPath & "\firststart")
+                IO.File.Create(My.Application.Info.DirectoryPath & "\firststart").Close()
                 Premier_Demarrage = True
 
                 'On montre la fenetre des options du logiciel
