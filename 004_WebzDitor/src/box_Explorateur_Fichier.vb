@@ -224,7 +224,7 @@ Public Class box_Explorateur_Fichier
             End If
             SetUpComboBox(CSI)
             Dim totalCount As Integer = dirList.Count + fileList.Count
-            ' Waits for any icon thread still walking lv1.Items before the items are cleared and
+            ' Waits for any icon thread still running before the items are cleared and
             ' rebuilt below.
             Event1.WaitOne()
             If totalCount > 0 Then
@@ -322,10 +322,15 @@ Public Class box_Explorateur_Fichier
         ' Errors on any item are skipped so that Event1.Set below is always reached; if it were
         ' not, the next Event1.WaitOne on the UI thread would block for good.
         On Error Resume Next
-        For Each lvi As ListViewItem In lv1.Items
+        Me.BeginInvoke(New Action(Of ListView)(AddressOf AppliquerIconesLv), lv1)
+        Event1.Set()
+    End Sub
+    'application des icones sur le thread de l'interface
+    Private Sub AppliquerIconesLv(ByVal lv As ListView)
+        On Error Resume Next
+        For Each lvi As ListViewItem In lv.Items
             lvi.ImageIndex = SystemImageListManager.GetIconIndex(lvi.Tag, False, False)
         Next
-        Event1.Set()
     End Sub
     'modification image (grand ou petit)
     Private Sub lv1_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lv1.VisibleChanged
@@ -415,6 +420,8 @@ Public Class box_Explorateur_Fichier
                     If My.Computer.FileSystem.DirectoryExists(Clipboard.GetFileDropList.Item(ii)) Then
                         If Not System.IO.Directory.Exists(Me.ExpTree1.SelectedItem.Path.ToString + "\" + previou + filenames) Then Exit Do
                     ElseIf My.Computer.FileSystem.FileExists(Clipboard.GetFileDropList.Item(ii)) AndAlso Not System.IO.File.Exists(Me.ExpTree1.SelectedItem.Path.ToString + "\" + previou + filenames) Then
+                        Exit Do
+                    ElseIf Not My.Computer.FileSystem.FileExists(Clipboard.GetFileDropList.Item(ii)) Then
                         Exit Do
                     End If
                     previou = previou + " Copie de "
@@ -610,7 +617,7 @@ Public Class box_Explorateur_Fichier
                 dirList = CSI.GetDirectories(True)
                 fileList = CSI.GetFiles()
             End If
-            SetUpComboBox(CSI)
+            SetUpComboBox_2(CSI)
             Dim totalCount As Integer = dirList.Count + fileList.Count
             ' Event2 is separate from Event1, so icon loading in one tab never holds up the other.
             Event2.WaitOne()
@@ -692,9 +699,7 @@ Public Class box_Explorateur_Fichier
     ''' </summary>
     Private Sub DoLoadLv_2()
         On Error Resume Next
-        For Each lvi As ListViewItem In lv2.Items
-            lvi.ImageIndex = SystemImageListManager.GetIconIndex(lvi.Tag, False, False)
-        Next
+        Me.BeginInvoke(New Action(Of ListView)(AddressOf AppliquerIconesLv), lv2)
         Event2.Set()
     End Sub
     'modification image (petit ou grand)
@@ -776,6 +781,8 @@ Public Class box_Explorateur_Fichier
                     If My.Computer.FileSystem.DirectoryExists(Clipboard.GetFileDropList.Item(ii)) Then
                         If Not System.IO.Directory.Exists(Me.ExpTree2.SelectedItem.Path.ToString + "\" + previou + filenames) Then Exit Do
                     ElseIf My.Computer.FileSystem.FileExists(Clipboard.GetFileDropList.Item(ii)) AndAlso Not System.IO.File.Exists(Me.ExpTree2.SelectedItem.Path.ToString + "\" + previou + filenames) Then
+                        Exit Do
+                    ElseIf Not My.Computer.FileSystem.FileExists(Clipboard.GetFileDropList.Item(ii)) Then
                         Exit Do
                     End If
                     previou = previou + " Copie de "

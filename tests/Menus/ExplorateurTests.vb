@@ -79,6 +79,21 @@ Namespace Menus
             Assert.Equal("p { }", File.ReadAllText(Path.Combine(Dossier, "sous", " Copie de a.css")))
         End Sub
 
+        <Fact>
+        Public Sub Coller_un_fichier_efface_depuis_la_copie_ne_colle_rien()
+            Parcourir(Dossier)
+            Selectionner("a.css")
+            Explorateur.CopierToolStripMenuItem.PerformClick()
+            File.Delete(Path.Combine(Dossier, "a.css"))
+
+            ' A paste that kept looking for a free name would stop only when the file came back.
+            Using Retour As New Threading.Timer(Sub(x) File.WriteAllText(Path.Combine(Dossier, "a.css"), "p { }"), Nothing, 3000, Threading.Timeout.Infinite)
+                Explorateur.CollerToolStripMenuItem.PerformClick()
+            End Using
+
+            Assert.Equal({"b.txt"}, Directory.GetFiles(Dossier).Select(Function(f) Path.GetFileName(f)))
+        End Sub
+
         ''' <summary>The end of the label edit that Renommer starts, with Nom typed.</summary>
         Private Sub Renommer(ByVal Ancien As String, ByVal Nom As String)
             Selectionner(Ancien)
