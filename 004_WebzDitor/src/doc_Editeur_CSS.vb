@@ -521,7 +521,7 @@ Public Class doc_Editeur_CSS
                 ' A refresh requested while a parse is running is dropped, not queued. The running
                 ' parse's result is what reaches the tree.
                 If Not Me.BackgroundWorker1.IsBusy Then
-                    Me.BackgroundWorker1.RunWorkerAsync()
+                    Me.BackgroundWorker1.RunWorkerAsync(Me.CodeEditorControl1.Document.Text)
                 End If
             End If
             ' Selecting root node 0, which is at level 0, makes CSS_Item_Selectionne clear the
@@ -536,12 +536,10 @@ Public Class doc_Editeur_CSS
     End Sub
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' Result is first set to the argument, which is Nothing because RunWorkerAsync is
-            ' called without one. If the parse throws, the exception is swallowed and Result stays
-            ' Nothing. The For Each in RunWorkerCompleted then fails, and its Catch leaves the
-            ' three groups empty.
-            e.Result = e.Argument
-            e.Result = CSS_Lecture.Récupérer_Nom_Class(True, Me.CodeEditorControl1.Document.Text)
+            ' The argument is the document text, read on the UI thread by Actualiser. If the parse
+            ' throws, the exception is swallowed and Result stays Nothing. The For Each in
+            ' RunWorkerCompleted then fails, and its Catch leaves the three groups empty.
+            e.Result = CSS_Lecture.Récupérer_Nom_Class(True, CStr(e.Argument))
         Catch ex As Exception
         End Try
     End Sub
