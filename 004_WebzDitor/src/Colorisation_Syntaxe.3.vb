@@ -92,7 +92,7 @@ With Document
       ), _
       New XElement(nBlk, _
         New XAttribute(nName, "text"), _
-        New XAttribute(nStyle, "text"), _
+        New XAttribute(nStyle, "Text"), _
         New XAttribute(nEsc, ""), _
         New XAttribute(nMulti, "true"), _
         New XElement(nKeys, _

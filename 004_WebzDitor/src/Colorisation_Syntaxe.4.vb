@@ -107,7 +107,7 @@ Partial Public Class Colorisation_Syntaxe
             ' The Name "text" is the value given to Startblock above. Its ChildBlocks list,
             ' added further down, names every block that can open directly in page text.
             block.Add(New XAttribute(nameName, "text"))
-            block.Add(New XAttribute(nameStyle, "text"))
+            block.Add(New XAttribute(nameStyle, "Text"))
             ' The escape character is written as an attribute with no characters rather than
             ' left out.
             block.Add(New XAttribute(nameEC, ""))
