@@ -90,6 +90,7 @@ Partial Public Class Class_Language
             Dim reader As New Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             reader.XmlResolver = Nothing
             Dim t As Xml.XmlNodeType
+            Try
             While reader.Read()
                 t = reader.NodeType
                 If t = Xml.XmlNodeType.Element Then
@@ -121,7 +122,9 @@ Partial Public Class Class_Language
                     End Select
                 End If
             End While
+            Finally
             reader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -136,6 +139,7 @@ Partial Public Class Class_Language
             Dim reader As New Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             reader.XmlResolver = Nothing
             Dim t As Xml.XmlNodeType
+            Try
             While reader.Read()
                 t = reader.NodeType
                 If t = Xml.XmlNodeType.Element Then
@@ -181,7 +185,9 @@ Partial Public Class Class_Language
                     End Select
                 End If
             End While
+            Finally
             reader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -195,6 +201,7 @@ Partial Public Class Class_Language
             Dim reader As New Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             reader.XmlResolver = Nothing
             Dim t As Xml.XmlNodeType
+            Try
             While reader.Read()
                 t = reader.NodeType
                 If t = Xml.XmlNodeType.Element Then
@@ -234,7 +241,9 @@ Partial Public Class Class_Language
                     End Select
                 End If
             End While
+            Finally
             reader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -248,6 +257,7 @@ Partial Public Class Class_Language
             Dim reader As New Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             reader.XmlResolver = Nothing
             Dim t As Xml.XmlNodeType
+            Try
             While reader.Read()
                 t = reader.NodeType
                 If t = Xml.XmlNodeType.Element Then
@@ -287,7 +297,9 @@ Partial Public Class Class_Language
                     End Select
                 End If
             End While
+            Finally
             reader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -301,6 +313,7 @@ Partial Public Class Class_Language
             Dim reader As New Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             reader.XmlResolver = Nothing
             Dim t As Xml.XmlNodeType
+            Try
             While reader.Read()
                 t = reader.NodeType
                 If t = Xml.XmlNodeType.Element Then
@@ -326,7 +339,9 @@ Partial Public Class Class_Language
                     End Select
                 End If
             End While
+            Finally
             reader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -340,6 +355,7 @@ Partial Public Class Class_Language
             Dim reader As New Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             reader.XmlResolver = Nothing
             Dim t As Xml.XmlNodeType
+            Try
             While reader.Read()
                 t = reader.NodeType
                 If t = Xml.XmlNodeType.Element Then
@@ -371,7 +387,9 @@ Partial Public Class Class_Language
                     End Select
                 End If
             End While
+            Finally
             reader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -385,6 +403,7 @@ Partial Public Class Class_Language
             Dim reader As New Xml.XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             reader.XmlResolver = Nothing
             Dim t As Xml.XmlNodeType
+            Try
             While reader.Read()
                 t = reader.NodeType
                 If t = Xml.XmlNodeType.Element Then
@@ -404,7 +423,9 @@ Partial Public Class Class_Language
                     End Select
                 End If
             End While
+            Finally
             reader.Close()
+            End Try
         End If
         Return Nothing
     End Function

@@ -18,6 +18,7 @@ Partial Public Class Class_Language
             ' Setting the resolver to Nothing keeps the reader from loading any external DTD or
             ' entity that the language file refers to. Only the file's own content is read.
             LG.XmlResolver = Nothing
+            Try
             While LG.Read
                 Select Case LG.NodeType
                     Case XmlNodeType.Element
@@ -86,7 +87,9 @@ Partial Public Class Class_Language
             End While
             ' A malformed file throws from Read before this point. Captions set before the bad
             ' spot stay applied and the rest keep their old text.
+            Finally
             LG.Close()
+            End Try
         End If
         ' The return type is Object and the value is always Nothing, so callers get no success or
         ' failure signal.
@@ -100,6 +103,7 @@ Partial Public Class Class_Language
         If File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
             Dim LG As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             LG.XmlResolver = Nothing
+            Try
             While LG.Read
                 Select Case LG.NodeType
                     Case XmlNodeType.Element
@@ -155,7 +159,9 @@ Partial Public Class Class_Language
                 End Select
             End While
             ' Later keys are lost when reading stops early, as in the clipboard method.
+            Finally
             LG.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -168,6 +174,7 @@ Partial Public Class Class_Language
         If File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
             Dim LG As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             LG.XmlResolver = Nothing
+            Try
             While LG.Read
                 Select Case LG.NodeType
                     Case XmlNodeType.Element
@@ -185,7 +192,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             LG.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -198,6 +207,7 @@ Partial Public Class Class_Language
         If File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
             Dim LG As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             LG.XmlResolver = Nothing
+            Try
             While LG.Read
                 Select Case LG.NodeType
                     Case XmlNodeType.Element
@@ -317,7 +327,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             LG.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -332,6 +344,7 @@ Partial Public Class Class_Language
         If File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
             Dim LG As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             LG.XmlResolver = Nothing
+            Try
             While LG.Read
                 Select Case LG.NodeType
                     Case XmlNodeType.Element
@@ -391,7 +404,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             LG.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -404,6 +419,7 @@ Partial Public Class Class_Language
         If File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
             Dim LG As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             LG.XmlResolver = Nothing
+            Try
             While LG.Read
                 Select Case LG.NodeType
                     Case XmlNodeType.Element
@@ -457,7 +473,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             LG.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -470,6 +488,7 @@ Partial Public Class Class_Language
         If File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) Then
             Dim LG As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             LG.XmlResolver = Nothing
+            Try
             While LG.Read
                 Select Case LG.NodeType
                     Case XmlNodeType.Element
@@ -522,7 +541,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             End While
+            Finally
             LG.Close()
+            End Try
         End If
         Return Nothing
     End Function

@@ -16,6 +16,7 @@ Partial Public Class Class_Language
             ' Read returns False at the end of the file, which ends the loop. A malformed file
             ' makes Read throw an XmlException, and nothing here catches it, so it leaves this
             ' function.
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -71,7 +72,9 @@ Partial Public Class Class_Language
                 End Select
             Loop
             ' Closing releases the file so the next loader can open it again.
+            Finally
             Xml.Close()
+            End Try
         End If
         ' The function has no result of its own; callers receive Nothing and use the call only for
         ' its effect on the window.
@@ -84,6 +87,7 @@ Partial Public Class Class_Language
         ' moving an editor id means changing all four editor loaders in the same way.
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -119,7 +123,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -129,6 +135,7 @@ Partial Public Class Class_Language
         ' Same scan and same ids as the JSP loader, applied to a text editor window.
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -164,7 +171,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -174,6 +183,7 @@ Partial Public Class Class_Language
         ' Same scan and same ids as the JSP loader, applied to an XML editor window.
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -209,7 +219,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -225,6 +237,7 @@ Partial Public Class Class_Language
     Public Shared Function Doc_PageDemarrage_Langue(Fenetre As doc_PageDemarrage)
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -251,7 +264,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -268,6 +283,7 @@ Partial Public Class Class_Language
     Public Shared Function AllerALaLigne_Langue()
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -286,7 +302,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -302,6 +320,7 @@ Partial Public Class Class_Language
         ' call can read it.
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -339,7 +358,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -351,6 +372,7 @@ Partial Public Class Class_Language
         ' same form that the wizard loader translates.
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -396,7 +418,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -406,6 +430,7 @@ Partial Public Class Class_Language
         ' Applies ids 643 to 645 to the HTML page hosted on the wizard's default instance.
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -421,7 +446,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -431,6 +458,7 @@ Partial Public Class Class_Language
         ' Applies ids 646 to 648 to the JSP page hosted on the wizard's default instance.
         If IO.File.Exists(Application.StartupPath & "\language\" & Option_WebzDitor.Language) = True Then
             Dim Xml As New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
+            Try
             Do While (Xml.Read())
                 Select Case Xml.NodeType
                     Case XmlNodeType.Element 'Nom du noeud
@@ -446,7 +474,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             Xml.Close()
+            End Try
         End If
         Return Nothing
     End Function

@@ -17,6 +17,7 @@ Partial Public Class Class_Language
             ' Read visits every node in document order. The whole file is always scanned, even
             ' after the last wanted entry has been found. A malformed file makes Read throw an
             ' XmlException to the caller. Captions already set before that point stay changed.
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     ' Only start tags are examined. Element text is taken by ReadString below, and
@@ -45,7 +46,9 @@ Partial Public Class Class_Language
                 End Select
             Loop
             ' Closing releases the language file, so the next language method can open it again.
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -57,6 +60,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -68,7 +72,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -79,6 +85,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -90,7 +97,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -101,6 +110,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -112,7 +122,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -123,6 +135,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -142,7 +155,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -153,6 +168,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -176,7 +192,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -187,6 +205,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -206,7 +225,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -219,6 +240,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -248,7 +270,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -259,6 +283,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -283,7 +308,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -294,6 +321,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -317,7 +345,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -330,6 +360,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -372,7 +403,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -385,6 +418,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -406,7 +440,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -417,6 +453,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -451,7 +488,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function
@@ -462,6 +501,7 @@ Partial Public Class Class_Language
         If IO.File.Exists(Application.StartupPath + "\language\" + Option_WebzDitor.Language) Then
             Dim MyXmlTextReader As New XmlTextReader(Application.StartupPath + "\language\" + Option_WebzDitor.Language)
             MyXmlTextReader.XmlResolver = Nothing
+            Try
             Do While (MyXmlTextReader.Read())
                 Select Case MyXmlTextReader.NodeType
                     Case XmlNodeType.Element
@@ -488,7 +528,9 @@ Partial Public Class Class_Language
                         End Select
                 End Select
             Loop
+            Finally
             MyXmlTextReader.Close()
+            End Try
         End If
         Return Nothing
     End Function

@@ -91,6 +91,7 @@ Partial Public Class Class_Language
             XM = New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             XM.XmlResolver = Nothing
 
+            Try
             While XM.Read
 
                 Select Case XM.NodeType
@@ -120,7 +121,9 @@ Partial Public Class Class_Language
 
             End While
 
+            Finally
             XM.Close()
+            End Try
 
         End If
 
@@ -142,6 +145,7 @@ Partial Public Class Class_Language
             XM = New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             XM.XmlResolver = Nothing
 
+            Try
             While XM.Read
 
                 Select Case XM.NodeType
@@ -175,7 +179,9 @@ Partial Public Class Class_Language
 
             End While
 
+            Finally
             XM.Close()
+            End Try
 
         End If
 
@@ -196,6 +202,7 @@ Partial Public Class Class_Language
             XM = New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             XM.XmlResolver = Nothing
 
+            Try
             While XM.Read
 
                 Select Case XM.NodeType
@@ -223,7 +230,9 @@ Partial Public Class Class_Language
 
             End While
 
+            Finally
             XM.Close()
+            End Try
 
         End If
 
@@ -244,6 +253,7 @@ Partial Public Class Class_Language
             XM = New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             XM.XmlResolver = Nothing
 
+            Try
             While XM.Read
 
                 Select Case XM.NodeType
@@ -276,7 +286,9 @@ Partial Public Class Class_Language
 
             End While
 
+            Finally
             XM.Close()
+            End Try
 
         End If
 
@@ -298,6 +310,7 @@ Partial Public Class Class_Language
             XM = New XmlTextReader(Application.StartupPath & "\language\" & Option_WebzDitor.Language)
             XM.XmlResolver = Nothing
 
+            Try
             While XM.Read
 
                 Select Case XM.NodeType
@@ -331,7 +344,9 @@ Partial Public Class Class_Language
 
             End While
 
+            Finally
             XM.Close()
+            End Try
 
         End If
 

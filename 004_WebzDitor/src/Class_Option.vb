@@ -681,6 +681,7 @@ Public Class Class_Option
             If My.Computer.FileSystem.FileExists("" & Application.StartupPath & "\config\site.xml") = True Then
                 Form1.Explorateur_de_Fichiers.ComboBox1.Items.Clear()
                 Dim XmlReader_Fichier As XmlTextReader = New XmlTextReader("" & Application.StartupPath & "\config\site.xml")
+                Try
                 While XmlReader_Fichier.Read()
                     Select Case XmlReader_Fichier.NodeType
                         Case XmlNodeType.Element
@@ -691,7 +692,9 @@ Public Class Class_Option
                             End Select
                     End Select
                 End While
+                Finally
                 XmlReader_Fichier.Close()
+                End Try
             End If
 
             ' The separator and LANGUAGEs.Val5 are added after all site titles, so they are always

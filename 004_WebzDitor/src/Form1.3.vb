@@ -131,6 +131,7 @@ Partial Public Class Form1
             If Variables.Option_WebzDitor.RecentFile = False Then
                 If My.Computer.FileSystem.FileExists(Application.StartupPath & "\config\recent.xml") = True Then
                     Dim xmla As New Xml.XmlTextReader(Application.StartupPath & "\config\recent.xml")
+                    Try
                     Do While xmla.Read()
                         Select Case xmla.NodeType
                             Case Xml.XmlNodeType.Element
@@ -151,7 +152,9 @@ Partial Public Class Form1
                                 End Select
                         End Select
                     Loop
+                    Finally
                     xmla.Close()
+                    End Try
                 End If
             End If
             '------------------------------------------
@@ -264,6 +267,7 @@ Partial Public Class Form1
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\config\site.xml") = True Then
                 Dim xmlr As New Xml.XmlTextReader(Application.StartupPath & "\config\site.xml")
 
+                Try
                 Do While xmlr.Read()
                     Select Case xmlr.NodeType
                         Case Xml.XmlNodeType.Element
@@ -282,7 +286,9 @@ Partial Public Class Form1
                             End Select
                     End Select
                 Loop
+                Finally
                 xmlr.Close()
+                End Try
             End If
             ' Second pass: every site title is listed in the combo box, which is cleared first so
             ' the list is not duplicated.
@@ -293,6 +299,7 @@ Partial Public Class Form1
                 Dim NomSite As String
 
                 ' Analyse le document XML.
+                Try
                 Do While xmlr.Read()
                     Select Case xmlr.NodeType
                         Case Xml.XmlNodeType.Element
@@ -304,7 +311,9 @@ Partial Public Class Form1
                             End Select
                     End Select
                 Loop
+                Finally
                 xmlr.Close()
+                End Try
             End If
             ' The separator and the extra entry always follow the site titles.
             Explorateur_de_Fichiers.ComboBox1.Items.Add("---------------")

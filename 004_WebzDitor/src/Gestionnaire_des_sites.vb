@@ -16,12 +16,15 @@ Public Class Gestionnaire_des_sites
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\config\site.xml") = True Then
                 Dim xmlr As New XmlTextReader(Application.StartupPath & "\config\site.xml")
                 xmlr.XmlResolver = Nothing
+                Try
                 Do While xmlr.Read()
                     If xmlr.NodeType = XmlNodeType.Element AndAlso xmlr.Name = "Site" Then
                         ListBox1.Items.Add(xmlr.GetAttribute("title"))
                     End If
                 Loop
+                Finally
                 xmlr.Close()
+                End Try
             End If
         Catch ex As Exception
             Deboguer.Err = ex

@@ -882,6 +882,7 @@ Public Class box_Explorateur_Fichier
                 ' With no resolver, external DTDs or entities referenced by site.xml are not
                 ' fetched.
                 structurereader2.XmlResolver = Nothing
+                Try
                 Do While (structurereader2.Read())
                     Select Case structurereader2.NodeType
                         Case Xml.XmlNodeType.Element
@@ -892,7 +893,9 @@ Public Class box_Explorateur_Fichier
                             End Select
                     End Select
                 Loop
+                Finally
                 structurereader2.Close()
+                End Try
             End If
             Me.ComboBox1.Items.Add("---------------")
             Me.ComboBox1.Items.Add(Variables.LANGUAGEs.Val5)
@@ -913,6 +916,7 @@ Public Class box_Explorateur_Fichier
                 If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & "config" & "\" & "site.xml") = True Then
                     Dim structurereader2 As New Xml.XmlTextReader(Application.StartupPath & "\" & "config" & "\" & "site.xml")
                     structurereader2.XmlResolver = Nothing
+                    Try
                     Do While (structurereader2.Read())
                         Select Case structurereader2.NodeType
                             Case Xml.XmlNodeType.Element
@@ -935,7 +939,9 @@ Public Class box_Explorateur_Fichier
                                 End Select
                         End Select
                     Loop
+                    Finally
                     structurereader2.Close()
+                    End Try
                 End If
             End If
         Catch ex As Exception
