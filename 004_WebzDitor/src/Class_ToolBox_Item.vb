@@ -819,7 +819,7 @@ Public Class Class_ToolBox_Item
         Form1.Insertions.ToolBox1.Nodes("Evénement").Nodes.Add(Noeud)
 
         Noeud = New ToolBox.VSTreeNode()
-        Noeud.Text = "event.cancellable"
+        Noeud.Text = "event.cancelable"
         Noeud.ImageIndex = 31
         Form1.Insertions.ToolBox1.Nodes("Evénement").Nodes.Add(Noeud)
 
