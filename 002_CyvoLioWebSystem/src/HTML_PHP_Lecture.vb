@@ -260,31 +260,31 @@ Public Class HTML_PHP_Lecture
     ''' </summary>
     Public Shared Function Lire_Toute_Les_Balises_De_Type(ByVal Value As String, ByVal html As String) As String()
         Dim html_2 As String = html
-        Dim lol As Integer = 0
-        Dim toto As Integer
+        Dim Debut As Integer = 0
+        Dim Fin As Integer
 
         html = html.ToLower
         Dim decoupe As Integer
-        Dim lol_2() As String
-        Dim mdr(-1) As String
-        Do While lol <> -1
-            lol = html.IndexOf(Value, lol)
-            If lol <> -1 Then
-                toto = html.IndexOf(">", lol + 1)
+        Dim Precedentes() As String
+        Dim Trouvees(-1) As String
+        Do While Debut <> -1
+            Debut = html.IndexOf(Value, Debut)
+            If Debut <> -1 Then
+                Fin = html.IndexOf(">", Debut + 1)
 
-                If toto <> -1 Then
-                    decoupe = toto - lol
-                    lol_2 = mdr
-                    ReDim mdr(lol_2.Length)
-                    lol_2.CopyTo(mdr, 0)
-                    mdr(lol_2.Length) = html_2.Substring(lol, decoupe + 1)
+                If Fin <> -1 Then
+                    decoupe = Fin - Debut
+                    Precedentes = Trouvees
+                    ReDim Trouvees(Precedentes.Length)
+                    Precedentes.CopyTo(Trouvees, 0)
+                    Trouvees(Precedentes.Length) = html_2.Substring(Debut, decoupe + 1)
                 End If
-                ' The next search starts at the ">" just found. When no ">" is left, toto is
+                ' The next search starts at the ">" just found. When no ">" is left, Fin is
                 ' -1 and the loop ends.
-                lol = toto + 0
+                Debut = Fin
             End If
         Loop
-        Return mdr
+        Return Trouvees
     End Function
     ''' <summary>
     ''' Returns each text between Value and the next Value_2, with both markers excluded, from
@@ -294,29 +294,29 @@ Public Class HTML_PHP_Lecture
     ''' </summary>
     Public Shared Function Lire(ByVal Value As String, ByVal Value_2 As String, ByVal html As String) As Array
         Dim html_2 As String = html
-        Dim lol As Integer = 0
-        Dim toto As Integer
+        Dim Debut As Integer = 0
+        Dim Fin As Integer
 
         html = html.ToLower
         Dim decoupe As Integer
-        Dim lol_2() As String
-        Dim mdr(-1) As String
-        Do While lol <> -1
-            lol = html.IndexOf(Value, lol)
-            If lol <> -1 Then
-                toto = html.IndexOf(Value_2, lol + Value.Length)
+        Dim Precedentes() As String
+        Dim Trouvees(-1) As String
+        Do While Debut <> -1
+            Debut = html.IndexOf(Value, Debut)
+            If Debut <> -1 Then
+                Fin = html.IndexOf(Value_2, Debut + Value.Length)
 
-                If toto <> -1 Then
-                    decoupe = toto - lol
-                    lol_2 = mdr
-                    ReDim mdr(lol_2.Length)
-                    lol_2.CopyTo(mdr, 0)
-                    mdr(lol_2.Length) = html_2.Substring(lol + Value.Length, decoupe - Value.Length)
+                If Fin <> -1 Then
+                    decoupe = Fin - Debut
+                    Precedentes = Trouvees
+                    ReDim Trouvees(Precedentes.Length)
+                    Precedentes.CopyTo(Trouvees, 0)
+                    Trouvees(Precedentes.Length) = html_2.Substring(Debut + Value.Length, decoupe - Value.Length)
                 End If
-                lol = toto + 0
+                Debut = Fin
             End If
         Loop
-        Return mdr
+        Return Trouvees
     End Function
     ''' <summary>
     ''' Returns True when an odd number of double quotes lies before index Position, meaning
