@@ -932,7 +932,7 @@ Public Class Class_Option
 
             ' These four start at 0 and keep it for any property missing from the file, or when
             ' the file does not exist. SetDesktopBounds below runs in either case.
-            Dim _Panel_height, _Panel_width, _Panel_Y, _Panel_x As Integer
+            Dim _Panel_height, _Panel_width, _Panel_x, _Panel_Y As Integer
 
             If My.Computer.FileSystem.FileExists("" & Application.StartupPath & "\config\" & Fichier & "") = True Then
                 Dim _Panel_reader As XmlTextReader = New XmlTextReader("" & Application.StartupPath & "\config\" & Fichier & "")
@@ -971,13 +971,13 @@ Public Class Class_Option
                                         Paneau.Location = New Point(Form1.Location.X, CInt(_Panel_reader.GetAttribute("value")))
 
                                     ElseIf _Panel_reader.GetAttribute("property") = "Bounds.Left" Then
-                                        ' The saved Left goes into _Panel_Y and the saved Top
-                                        ' into _Panel_x. These become the first and second
+                                        ' The saved Left goes into _Panel_x and the saved Top
+                                        ' into _Panel_Y. These become the first and second
                                         ' arguments of SetDesktopBounds, in that order.
-                                        _Panel_Y = CInt(_Panel_reader.GetAttribute("value"))
+                                        _Panel_x = CInt(_Panel_reader.GetAttribute("value"))
 
                                     ElseIf _Panel_reader.GetAttribute("property") = "Bounds.Top" Then
-                                        _Panel_x = CInt(_Panel_reader.GetAttribute("value"))
+                                        _Panel_Y = CInt(_Panel_reader.GetAttribute("value"))
 
                                     ElseIf _Panel_reader.GetAttribute("property") = "Bounds.Height" Then
                                         _Panel_height = CInt(_Panel_reader.GetAttribute("value"))
@@ -1000,7 +1000,7 @@ Public Class Class_Option
 
             End If
 
-            Paneau.SetDesktopBounds(_Panel_Y, _Panel_x, _Panel_width, _Panel_height)
+            Paneau.SetDesktopBounds(_Panel_x, _Panel_Y, _Panel_width, _Panel_height)
 
         Catch ex As Exception
             Deboguer.Err = ex
