@@ -69,7 +69,18 @@ Namespace Menus
                                              CType(Champ_Prive(d, "cancelButton"), Button).PerformClick()
                                          Else
                                              CType(Champ_Prive(d, "fileNameComboBox"), ComboBox).Text = Chemin
+                                             ' Mono's dialog makes the pictures' thumbnails on a thread that waits for the
+                                             ' window while it holds a lock the Open button takes too: the lock is taken
+                                             ' first, while the window still answers.
+                                             Dim Vignettes As Object = Champ_Prive(Champ_Prive(d, "mwfFileView"), "thumbCreator")
+                                             Dim Verrou As Object = If(Vignettes Is Nothing, New Object, Champ_Prive(Vignettes, "lockobject"))
+                                             Dim Tenu As Boolean
+                                             Attendre(Function()
+                                                          Tenu = Threading.Monitor.TryEnter(Verrou)
+                                                          Return Tenu
+                                                      End Function)
                                              CType(Champ_Prive(d, "openSaveButton"), Button).PerformClick()
+                                             If Tenu Then Threading.Monitor.Exit(Verrou)
                                          End If
                                      End Sub)
         End Sub
