@@ -330,8 +330,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This controls the same panel as RechercherEtRemplacerToolStripMenuItem_Click. Only this
-    ''' handler keeps the check mark in step with the panel.
+    ''' This controls the same panel as RechercherEtRemplacerToolStripMenuItem_Click, which checks
+    ''' this item when it shows the panel.
     ''' </summary>
     Private Sub RechercherRemplacerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RechercherRemplacerToolStripMenuItem.Click
         Try
