@@ -37,7 +37,6 @@ Partial Public Class Class_Language
                             End Select
                     End Select
                 End While
-                reader.Close()
                 End Using
             End If
         Catch ex As Exception
