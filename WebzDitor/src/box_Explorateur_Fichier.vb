@@ -319,8 +319,9 @@ Public Class box_Explorateur_Fichier
     End Sub
     'icon charegement
     Private Sub DoLoadLv()
-        ' Errors on any item are skipped so that Event1.Set below is always reached; if it were
-        ' not, the next Event1.WaitOne on the UI thread would block for good.
+        ' The icons are set on the UI thread, which owns lv1. An error in posting them is skipped
+        ' so that Event1.Set below is always reached; if it were not, the next Event1.WaitOne on
+        ' the UI thread would block for good.
         On Error Resume Next
         Me.BeginInvoke(New Action(Of ListView)(AddressOf AppliquerIconesLv), lv1)
         Event1.Set()
@@ -694,8 +695,8 @@ Public Class box_Explorateur_Fichier
         End Try
     End Sub
     ''' <summary>
-    ''' Same as DoLoadLv but for lv2: errors are skipped so that Event2.Set always runs and the next
-    ''' Event2.WaitOne does not block for good.
+    ''' Same as DoLoadLv but for lv2: an error in posting the icons is skipped so that Event2.Set
+    ''' always runs and the next Event2.WaitOne does not block for good.
     ''' </summary>
     Private Sub DoLoadLv_2()
         On Error Resume Next
