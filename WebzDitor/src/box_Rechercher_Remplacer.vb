@@ -140,9 +140,9 @@ Public Class box_Rechercher_Remplacer
                 Text1 = CType(Form1.ActiveMdiChild, doc_Editeur_PHP).CodeEditorControl1.Document.Text.ToLower
             End If
 
-            ' A POSITION at or past the last character counts as the end of the document. It also
-            ' covers an empty document, whose length minus one is -1.
-            If POSITION < Text1.Length - 1 Then
+            ' A POSITION past the last character counts as the end of the document, and so do an
+            ' empty document and an empty search text, which would match at every index.
+            If Recheche <> "" AndAlso POSITION < Text1.Length Then
                 For i As Integer = POSITION To Text1.Length - 1
                     If Text1.Substring(i).StartsWith(Recheche) Then
 
@@ -230,7 +230,7 @@ Public Class box_Rechercher_Remplacer
                         ' POSITION moves past the whole match, so the next search starts after it.
                         ' For a document "abcabc" and a search for "bc", the first call selects
                         ' index 1 and sets POSITION to 3, the second selects index 4 and sets it
-                        ' to 6, and the third shows the end message because 6 is not below 5.
+                        ' to 6, and the third shows the end message because 6 is not below 6.
                         POSITION = i + Recheche.Length
                         Exit Function
                     Else

@@ -82,14 +82,17 @@ Namespace Menus
             Assert.Equal("a b A c", Document.CodeEditorControl1.Document.Text)
         End Sub
 
-        <Fact>
-        Public Sub Remplacer_tout_remplace_chaque_occurrence()
-            Preparer("chien chienx chienx", "chien", "c")
+        <Theory>
+        <InlineData("chien chienx chienx", "chien", "c", "c cx cx")>
+        <InlineData("aa", "a", "b", "bb")>
+        <InlineData("a b", "", "x", "a b")>
+        Public Sub Remplacer_tout_remplace_chaque_occurrence(ByVal Texte As String, ByVal Cherche As String, ByVal Remplace As String, ByVal Attendu As String)
+            Preparer(Texte, Cherche, Remplace)
             Quand_Message(DialogResult.OK)
 
             Fenetre.Rechercher_Remplacer.ToolStripButton3.PerformClick()
 
-            Assert.Equal("c cx cx", Document.CodeEditorControl1.Document.Text)
+            Assert.Equal(Attendu, Document.CodeEditorControl1.Document.Text)
         End Sub
 
     End Class
